@@ -1,0 +1,22 @@
+Public Class frmDefinities
+
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxOnderwerp.SelectedIndexChanged
+        ' zie ook de Resources-editor.
+
+        Dim strIniFileMetCommentaar As String
+        ' lees mbv "My" namespace de tekst uit het resources bestand.
+
+        strIniFileMetCommentaar = My.Resources.IniFileMetCommentaar.ToString()
+        ' Must equal the "Ini-File" item text in the designer exactly; any other selection leaves
+        ' the pane's previous text showing.
+        If ListBoxOnderwerp.Text = "Ini-File" Then
+            TextBoxTekst.Text = strIniFileMetCommentaar
+        End If
+
+
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        Me.Close()
+    End Sub
+End Class
