@@ -1,20 +1,10 @@
 Class INI_file
 
-    'Below is the external method from the kernel32.DLL
-    Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" _
-                            (ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-                             ByVal lpString As String, ByVal lpFileName As String) As Integer
-
     'Note:
     'ByVal lpApplicationName As String" -  Your section name, within brackets
     'ByVal lpKeyname as string"         -  The item within the section
     'ByVal lpString as string"          -  The value that is written to the item
     'ByVal lpFileName as string         -  The full path (you can just use "test.ini" instead just make sure it is in the Application path) to your ini
-
-    Private Declare Unicode Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringW" _
-                            (ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-                              ByVal lpDefault As String, ByVal lpReturnedString As String, _
-                              ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     Public Shared Function Lezen(ByVal INIPath As String,ByVal SectionName As String, _
                               ByVal KeyName As String, ByVal DefaultValue As String) As String
