@@ -48,9 +48,9 @@ Partial Public Class frmInstellingenWijzigen
         optInitialTechnicalViewSettingsAmerikaans.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("A")
         optInitialTechnicalViewSettingsEuropees.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("E")
         optInitialTechnicalViewSettings3Aanzichten.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("3")
-        optInitialTechnicalViewSettings6Aanzichten.Checked = Not UCase(Instelling.InitialTechnicalViewsSettings).Contains("6")
-        chkInitialTechnicalViewSettingsKleuren.Checked = Not UCase(Instelling.InitialTechnicalViewsSettings).Contains("C")
-        chkInitialTechnicalViewSettingsNamen.Checked = Not UCase(Instelling.InitialTechnicalViewsSettings).Contains("N")
+        optInitialTechnicalViewSettings6Aanzichten.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("6")
+        chkInitialTechnicalViewSettingsKleuren.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("C")
+        chkInitialTechnicalViewSettingsNamen.Checked = UCase(Instelling.InitialTechnicalViewsSettings).Contains("N")
 
         'Tooncursustechnieken checkboxes
         chkUsePastelColors.Checked = AanUit(Instelling.UsePastelColors)
