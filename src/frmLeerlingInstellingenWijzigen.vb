@@ -59,7 +59,7 @@ Public Class frmLeerlingInstellingenWijzigen
         Me.Close()
     End Sub
 
-    Private Sub cmdVerwijderTestResultaten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdVerwijderTestResultaten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdVerwijderTestResultaten.Click
         Dim byte_waarde_0 As Byte
         Dim short_waarde_0 As Short
         Using BinaryWriterLeerling As New System.IO.BinaryWriter(IO.File.Open(LeerlingBestandsNaam, IO.FileMode.Open, IO.FileAccess.Write, IO.FileShare.ReadWrite))
