@@ -96,23 +96,24 @@ Partial Public Class frmNieuweLeerling
 
                                 'guidanceIsOnInitially
                                 WriteFile.BaseStream.Seek(51, SeekOrigin.Begin)
-                                ' Each flag byte is written only when its setting starts with Y or
-                                ' y, one after another from 51. A flag that is off writes nothing,
-                                ' and the later flags move down. An empty setting makes First
-                                ' throw; the inner catch reports it, and the file keeps the bytes
-                                ' already written.
+                                ' Each flag byte, 51 to 54, is written only when its setting starts
+                                ' with Y or y; a flag that is off keeps its zero. An empty setting
+                                ' makes First throw; the inner catch reports it, and the file keeps
+                                ' the bytes already written.
                                 If UCase(instelling.GuidanceIsOnInitially.First) = "Y" Then
                                     Dim stest As Boolean = (UCase(instelling.GuidanceIsOnInitially.First) = "Y")
                                     WriteFile.Write(stest)
                                     SP.GuidanceIsOnInitially = 1
                                 End If
                                 'guidanceCanBeSwitchedOnOrOff
+                                WriteFile.BaseStream.Seek(52, SeekOrigin.Begin)
                                 If UCase(instelling.GuidanceCanBeSwitchedOnOrOff.First) = "Y" Then
                                     Dim stest As Boolean = (UCase(instelling.GuidanceCanBeSwitchedOnOrOff.First) = "Y")
                                     WriteFile.Write(stest)
                                     SP.GuidanceCanBeSwitchedOnOrOff = 1
                                 End If
                                 'Guidance can be restarted
+                                WriteFile.BaseStream.Seek(53, SeekOrigin.Begin)
                                 If UCase(instelling.GuidanceCanBeRestarted.First) = "Y" Then
                                     Dim stest As Boolean = (UCase(instelling.GuidanceCanBeRestarted.First) = "Y")
                                     WriteFile.Write(stest)
@@ -120,6 +121,7 @@ Partial Public Class frmNieuweLeerling
                                 End If
 
                                 'TestResultsAreStored
+                                WriteFile.BaseStream.Seek(54, SeekOrigin.Begin)
                                 If UCase(instelling.TestResultsAreStored.First) = "Y" Then
                                     Dim stest As Boolean = (UCase(instelling.TestResultsAreStored.First) = "Y")
                                     WriteFile.Write(stest)
