@@ -209,7 +209,7 @@ Public Class frmLeerlingInstellingenWijzigen
         'rename the .results file 
         MijnOrigineleBestandsNaam = LeerlingBestandsNaam
         WerkDirectory = System.IO.Path.GetDirectoryName(MijnOrigineleBestandsNaam)
-        MijnNieuweBestandsNaam = WerkDirectory & "\" & nieuwe_naam & ".Results"
+        MijnNieuweBestandsNaam = System.IO.Path.Combine(WerkDirectory, nieuwe_naam & ".Results")
 
         'we may only rename if the files are not the same.
         If UCase(MijnNieuweBestandsNaam) <> UCase(MijnOrigineleBestandsNaam) Then
