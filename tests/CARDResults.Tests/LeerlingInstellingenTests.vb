@@ -1,0 +1,108 @@
+Imports CARDResults
+
+''' <summary>
+''' Jobs J20 to J22: the student settings, frmLeerlingInstellingenWijzigen, opened with Instellen.
+''' </summary>
+Public Class LeerlingInstellingenTests
+    Inherits WinCARDTest
+
+    Private ReadOnly Property BestandJan As String
+        Get
+            Return Path.Combine(Map, "res", "Klas A", "JanJansen.Results")
+        End Get
+    End Property
+
+    ''' <summary>Opens the settings of JanJansen with Instellen; returns the message boxes answered.</summary>
+    Private Function Instellen(ByVal actie As Action(Of frmLeerlingInstellingenWijzigen)) As Integer
+        Dim venster = Hoofdvenster()
+        Kies("Klas A", "JanJansen")
+        Return Bedien(Of frmLeerlingInstellingenWijzigen)(Sub() venster.cmdInstellingen.PerformClick(), actie)
+    End Function
+
+    <Fact>
+    Public Sub J20_SturingFlagsAreShownAndWrittenIntoTheResultsFile()
+        Instellen(Sub(dialoog)
+                      Assert.True(dialoog.chkGuidanceIsOn.Checked)
+                      Assert.False(dialoog.chkGuidanceCanBeSwitchedOnOrOff.Checked)
+                      Assert.True(dialoog.chkTestResultsAreSstored.Checked)
+                      Assert.False(dialoog.chkGuidanceStartsFromStart.Checked)
+                      dialoog.chkGuidanceIsOn.Checked = False
+                      dialoog.chkGuidanceCanBeSwitchedOnOrOff.Checked = True
+                      dialoog.chkGuidanceCanBeRestarted.Checked = True
+                      dialoog.chkGuidanceStartsFromStart.Checked = True
+                      dialoog.cmdOK.PerformClick()
+                  End Sub)
+        Dim bytes = File.ReadAllBytes(BestandJan)
+        Assert.Equal({0, 1, 1, 1}, bytes.Skip(51).Take(4).Select(Function(b) CInt(b)))
+        Assert.All(bytes.Skip(45).Take(6), Sub(b) Assert.Equal(0, b))
+    End Sub
+
+    <Fact>
+    Public Sub J21_NameAndPasswordAreChanged()
+        Dim instellingen As New frmLeerlingInstellingenWijzigen
+        Instellen(Sub(dialoog)
+                      dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
+                      dialoog.txtNaamLeerling.Text = "JanJanssen"
+                      dialoog.txtWachtwoord1.Text = "wachtwoord123"
+                      dialoog.txtWachtwoord2.Text = "wachtwoord123"
+                      dialoog.cmdVeranderWachtwoord.PerformClick()
+                      dialoog.cmdOK.PerformClick()
+                  End Sub)
+        Dim nieuw As String = Path.Combine(Map, "res", "Klas A", "JanJanssen.Results")
+        Assert.False(File.Exists(BestandJan))
+        Dim bytes = File.ReadAllBytes(nieuw)
+        Assert.Equal(instellingen.generate_file_name_checksum("JanJanssen.Results"), BitConverter.ToInt32(bytes, 30))
+        Assert.Equal(instellingen.generate_password_check_number("wachtwoord123", 1), BitConverter.ToInt32(bytes, 34))
+        Assert.Equal(instellingen.generate_password_check_number("wachtwoord123", 2), BitConverter.ToInt32(bytes, 38))
+        Assert.Equal(instellingen.generate_password_check_on_remainder("wachtwoord123"), BitConverter.ToInt16(bytes, 42))
+        Assert.NotNull(Knoop("Klas A", "JanJanssen"))
+        Assert.Equal(nieuw, Inlezen.Instellingen("Klas A").Leerlingen("JanJanssen").Bestand.Replace("\", "/"))
+
+        Hoofdvenster().cmdVervers.PerformClick()
+        Assert.True(Inlezen.Instellingen("Klas A").Leerlingen("JanJanssen").file_naam_niet_gewijzigd)
+    End Sub
+
+    <Fact>
+    Public Sub J21_APasswordAloneKeepsTheName()
+        Instellen(Sub(dialoog)
+                      dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
+                      dialoog.txtWachtwoord1.Text = "geheim"
+                      dialoog.txtWachtwoord2.Text = "geheim"
+                      dialoog.cmdVeranderWachtwoord.PerformClick()
+                  End Sub)
+        Dim bytes = File.ReadAllBytes(BestandJan)
+        Assert.Equal(New frmLeerlingInstellingenWijzigen().generate_password_check_number("geheim", 1), BitConverter.ToInt32(bytes, 34))
+        Assert.NotNull(Knoop("Klas A", "JanJansen"))
+    End Sub
+
+    <Fact>
+    Public Sub J21_UnequalOrShortPasswordsAreRefused()
+        For Each wachtwoorden As String() In {New String() {"wachtwoord1", "wachtwoord2"}, New String() {"kort", "kort"}}
+            Dim meldingen = Instellen(Sub(dialoog)
+                                          dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
+                                          dialoog.txtNaamLeerling.Text = "JanJanssen"
+                                          dialoog.txtWachtwoord1.Text = wachtwoorden(0)
+                                          dialoog.txtWachtwoord2.Text = wachtwoorden(1)
+                                          dialoog.cmdVeranderWachtwoord.PerformClick()
+                                      End Sub)
+            Assert.Equal(1, meldingen)
+            Assert.True(File.Exists(BestandJan))
+        Next
+        Assert.Equal(0, BitConverter.ToInt32(File.ReadAllBytes(BestandJan), 34))
+    End Sub
+
+    <Fact>
+    Public Sub J22_VerwijderAlleTestResultatenClearsTheTestSlotsOnly()
+        Dim voor = File.ReadAllBytes(BestandJan)
+        Instellen(Sub(dialoog)
+                      dialoog.TabControl1.SelectedTab = dialoog.TabPageResultaat
+                      dialoog.cmdVerwijderTestResultaten.PerformClick()
+                  End Sub)
+        Dim na = File.ReadAllBytes(BestandJan)
+        Assert.All(na.Take(19), Sub(b) Assert.Equal(0, b))
+        Assert.Equal(voor.Skip(19), na.Skip(19))
+        Hoofdvenster().cmdVervers.PerformClick()
+        Assert.Empty(Knoop("Klas A", "JanJansen").Nodes)
+    End Sub
+
+End Class
