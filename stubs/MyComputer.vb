@@ -2,7 +2,8 @@
 ' My.Computer.FileSystem.DeleteFile(file, UIOption, RecycleOption) calls DeleteDirectory and
 ' throws, and FileIO.FileSystem.DeleteFile with SendToRecycleBin leaves the file in place, so no
 ' class or student could be deleted. There is no recycle bin here: DeleteFile deletes the file.
-' Every member hands on to Microsoft.VisualBasic.FileIO.FileSystem.
+' GetFiles patterns match case-sensitively under Mono; here they match as on Windows. Every
+' member hands on to Microsoft.VisualBasic.FileIO.FileSystem.
 Imports System.Collections.ObjectModel
 Imports Microsoft.VisualBasic.FileIO
 
@@ -23,8 +24,13 @@ Namespace My
             End Set
         End Property
 
+        ''' <summary>
+        ''' The patterns match without regard to case, as on Windows: the program asks for
+        ''' "WinCard*.txt" and "*.Results", and moves a student to NAME.results.
+        ''' </summary>
         Public Function GetFiles(ByVal directory As String, ByVal searchType As SearchOption, ByVal ParamArray wildcards() As String) As ReadOnlyCollection(Of String)
-            Return FileIO.FileSystem.GetFiles(directory, searchType, wildcards)
+            Return New ReadOnlyCollection(Of String)(FileIO.FileSystem.GetFiles(directory, searchType).Where(
+                Function(bestand) wildcards.Any(Function(patroon) UCase(IO.Path.GetFileName(bestand)) Like UCase(patroon))).ToList())
         End Function
 
         Public Function FileExists(ByVal file As String) As Boolean

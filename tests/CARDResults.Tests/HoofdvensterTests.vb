@@ -224,6 +224,8 @@ Public Class HoofdvensterTests
         Assert.NotNull(Knoop("Klas B", "JanJansen", "Toets A"))
         Assert.Null(Knoop("Klas A", "JanJansen"))
         Assert.True(Inlezen.Instellingen("Klas B").Leerlingen.ContainsKey("JanJansen"))
+        venster.cmdVervers.PerformClick()
+        Assert.NotNull(Knoop("Klas B", "JanJansen", "Toets A"))
     End Sub
 
     <Fact>

@@ -29,6 +29,7 @@ Public Class KlasInstellingenTests
                       Assert.False(dialoog.chkRotateOnExcercise.Checked)
                       Assert.False(dialoog.chkGuidanceIsOnInitially.Checked)
                       Assert.Equal("WinCARD.txt", dialoog.cboTextFile.Text)
+                      Assert.Equal({"WinCARD.txt"}, dialoog.cboTextFile.Items.Cast(Of String))
                       dialoog.optInitialTechnicalViewSettings6Aanzichten.Checked = True
                       dialoog.chkInitialTechnicalViewSettingsKleuren.Checked = True
                       dialoog.chkMonopolizeSystem.Checked = False
