@@ -48,6 +48,8 @@ Public Class HoofdvensterTests
         Assert.Equal(Map, CARDResults.My.MySettings.Default.CurrentDirectory)
         Assert.Equal(Map, Environment.CurrentDirectory)
         Assert.NotNull(Knoop("Klas A", "JanJansen"))
+        venster.Close()
+        Assert.Equal(Map, New CARDResults.My.MySettings().CurrentDirectory)
     End Sub
 
     <Fact>
