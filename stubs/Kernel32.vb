@@ -21,7 +21,7 @@ Module Kernel32
         Return iniParser
     End Function
 
-    Private Function Inlezen(ByVal lpFileName As String) As IniData
+    Private Function IniLezen(ByVal lpFileName As String) As IniData
         If IO.File.Exists(lpFileName) Then Return Parser().ReadFile(lpFileName, Codering)
         Return New IniDataCaseInsensitive()
     End Function
@@ -34,7 +34,7 @@ Module Kernel32
     Function GetPrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String,
                                      ByVal lpDefault As String, ByRef lpReturnedString As String,
                                      ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-        Dim data As IniData = Inlezen(lpFileName)
+        Dim data As IniData = IniLezen(lpFileName)
         Dim resultaat As String = lpDefault
         If lpApplicationName Is Nothing Then
             resultaat = String.Concat(data.Sections.Select(Function(sectie) sectie.SectionName & vbNullChar))
@@ -60,7 +60,7 @@ Module Kernel32
     ''' </summary>
     Function WritePrivateProfileString(ByVal lpApplicationName As String, ByVal lpKeyName As String,
                                        ByVal lpString As String, ByVal lpFileName As String) As Integer
-        Dim data As IniData = Inlezen(lpFileName)
+        Dim data As IniData = IniLezen(lpFileName)
         If lpKeyName Is Nothing Then
             data.Sections.RemoveSection(lpApplicationName)
         ElseIf lpString Is Nothing Then
