@@ -93,11 +93,7 @@ Public MustInherit Class WinCARDTest
             BitConverter.GetBytes(CUShort(poging(3))).CopyTo(data, slot * 15 + 11)
             slot += 1
         Next
-        Dim checksum As Integer = 0
-        Dim hoofdletters As String = UCase(checksumNaam & ".Results")
-        For i As Integer = 1 To hoofdletters.Length
-            checksum += i * Asc(hoofdletters(i - 1))
-        Next
+        Dim checksum As Integer = CARDResults.My.MyProject.Forms.frmLeerlingInstellingenWijzigen.generate_file_name_checksum(checksumNaam & ".Results")
         BitConverter.GetBytes(checksum).CopyTo(data, 30)
         data(45) = 1
         data(51) = 1
@@ -134,14 +130,14 @@ Public MustInherit Class WinCARDTest
         Return Hoofdvenster().Controls.Find(naam, True)(0).Controls(0).Text
     End Function
 
+    Private ReadOnly Behandeld As New List(Of Form)
+    Private Meldingen As Integer
+
     ''' <summary>
     ''' Runs start; each window that opens meanwhile is handled on a timer tick: a message box is
     ''' answered with its default button, any other new window of type T is handed to actie once
     ''' and closed after it when still open. Returns the number of message boxes answered.
     ''' </summary>
-    Private ReadOnly Behandeld As New List(Of Form)
-    Private Meldingen As Integer
-
     Protected Function Bedien(Of T As Form)(ByVal start As Action, Optional ByVal actie As Action(Of T) = Nothing) As Integer
         Dim vooraf As New List(Of Form)(Application.OpenForms.Cast(Of Form).Where(Function(venster) venster.Visible)) From {CARDResults.My.MyProject.Forms.frmCardManager}
         Dim meldingenVooraf As Integer = Meldingen
