@@ -84,7 +84,6 @@ Partial Class frmNieuwe_Instelling
         '
         'cmdOK
         '
-        Me.cmdOK.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.cmdOK.Location = New System.Drawing.Point(398, 149)
         Me.cmdOK.Name = "cmdOK"
         Me.cmdOK.Size = New System.Drawing.Size(75, 23)

@@ -49,6 +49,7 @@ Partial Public Class frmNieuwe_Instelling
         Inlezen.VulInstelling(iniFileNeuw, False)
 
         NieuweInstellingNaam = txtNaam.Text
+        Me.DialogResult = DialogResult.OK
         Me.Hide()
     End Sub
 

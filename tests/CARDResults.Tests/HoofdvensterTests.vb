@@ -137,6 +137,29 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
+    Public Sub J8_AnExistingNameKeepsTheDialogOpen()
+        Dim venster = Hoofdvenster()
+        Dim ini As String = Path.Combine(Map, "ini", "Klas A.ini")
+        Dim voor As String = File.ReadAllText(ini)
+        Dim klassen As Integer = venster.TreeView1.Nodes.Count
+        Dim meldingen = Bedien(Of frmNieuwe_Instelling)(Sub() venster.cmdNieuweKlas.PerformClick(),
+                                                        Sub(dialoog)
+                                                            Dim gesloten As Boolean = False
+                                                            AddHandler dialoog.FormClosed, Sub() gesloten = True
+                                                            dialoog.txtNaam.Text = "Klas A"
+                                                            dialoog.cmdOK.PerformClick()
+                                                            Assert.False(gesloten)
+                                                            dialoog.txtNaam.Text = "Klas 7"
+                                                            dialoog.cmdOK.PerformClick()
+                                                        End Sub)
+        Assert.Equal(1, meldingen)
+        Assert.Equal(voor, File.ReadAllText(ini))
+        Assert.True(File.Exists(Path.Combine(Map, "ini", "Klas 7.ini")))
+        Assert.Equal(klassen + 1, venster.TreeView1.Nodes.Count)
+        Assert.NotNull(Knoop("Klas 7"))
+    End Sub
+
+    <Fact>
     Public Sub J9_NieuweLeerlingCreatesAResultsFilePerLine()
         Dim venster = Hoofdvenster()
         Kies("Klas B")
