@@ -42,7 +42,7 @@ Partial Public Class frmNieuweLeerling
         Dim Invalid_Filename_Chars = System.IO.Path.GetInvalidFileNameChars()
         For Each Naam As String In NieuweLeerlingen
             If Naam <> "" Then
-                Dim fileStudent As String = ResultatenDirectory + "\" + Naam + ".Results"
+                Dim fileStudent As String = IO.Path.GetFullPath(IO.Path.Combine(ResultatenDirectory, Naam + ".Results"))
                 ' An existing results file is left untouched, and that student is not added to the
                 ' class.
                 If FileIO.FileSystem.FileExists(fileStudent) = False Then '£ bestaat niet
@@ -74,6 +74,10 @@ Partial Public Class frmNieuweLeerling
                                 ' written, so a later failure still leaves them in the class and
                                 ' in NieuweLeerlingNamen.
                                 Dim SP As New CARD.Leerling(Naam, fileStudent)
+                                SP.file_name_checksum = fn_checksum
+                                SP.password_checksum1 = passwordNumber1
+                                SP.password_checksum2 = passwordNumber2
+                                SP.password_checksum_remainder = sPassword
                                 instelling.Leerlingen.Add(Naam, SP)
                                 NieuweLeerlingNamen.Add(Naam)
 

@@ -76,6 +76,46 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
+    Public Sub J21_StudentsMadeWithNieuweLeerlingAreChangedBeforeVerversen()
+        Dim venster = Hoofdvenster()
+        Dim regels As New frmLeerlingInstellingenWijzigen
+        Kies("Klas B")
+        Bedien(Of frmNieuweLeerling)(Sub() venster.cmdNieuweLeerling.PerformClick(),
+                                     Sub(dialoog)
+                                         dialoog.txtNieuweLeerling.Text = "JanKorteweg" & vbCrLf & "FemkeSmit"
+                                         dialoog.txtWachtwoord.Text = "geheim123"
+                                         dialoog.cmdOK.PerformClick()
+                                     End Sub)
+        Dim femke As String = Path.Combine(Map, "res", "Klas B", "FemkeSmit.Results")
+        Dim voor = File.ReadAllBytes(femke)
+        Kies("Klas B", "FemkeSmit")
+        Assert.Equal(0, Bedien(Of frmLeerlingInstellingenWijzigen)(Sub() venster.cmdInstellingen.PerformClick(),
+                     Sub(dialoog)
+                         dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
+                         dialoog.txtWachtwoord1.Text = "Roos12345"
+                         dialoog.txtWachtwoord2.Text = "Roos12345"
+                         dialoog.cmdVeranderWachtwoord.PerformClick()
+                     End Sub))
+        Dim na = File.ReadAllBytes(femke)
+        Assert.Equal(voor.Take(34), na.Take(34))
+        Assert.Equal(regels.generate_password_check_number("Roos12345", 1), BitConverter.ToInt32(na, 34))
+
+        Dim jan As String = Path.Combine(Map, "res", "Klas B", "JanKorteweg.Results")
+        voor = File.ReadAllBytes(jan)
+        Kies("Klas B", "JanKorteweg")
+        Bedien(Of frmLeerlingInstellingenWijzigen)(Sub() venster.cmdInstellingen.PerformClick(),
+                     Sub(dialoog)
+                         dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
+                         dialoog.txtNaamLeerling.Text = "JanKortewegB"
+                         dialoog.cmdVeranderWachtwoord.PerformClick()
+                     End Sub)
+        Assert.False(File.Exists(jan))
+        na = File.ReadAllBytes(Path.Combine(Map, "res", "Klas B", "JanKortewegB.Results"))
+        Assert.Equal(regels.generate_file_name_checksum("JanKortewegB.Results"), BitConverter.ToInt32(na, 30))
+        Assert.Equal(voor.Skip(34).Take(10), na.Skip(34).Take(10))
+    End Sub
+
+    <Fact>
     Public Sub J21_UnequalOrShortPasswordsAreRefused()
         For Each wachtwoorden As String() In {New String() {"wachtwoord1", "wachtwoord2"}, New String() {"kort", "kort"}}
             Dim meldingen = Instellen(Sub(dialoog)
