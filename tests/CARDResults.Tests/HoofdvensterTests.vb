@@ -163,12 +163,7 @@ Public Class HoofdvensterTests
     Public Sub J9_NieuweLeerlingCreatesAResultsFilePerLine()
         Dim venster = Hoofdvenster()
         Kies("Klas B")
-        Bedien(Of frmNieuweLeerling)(Sub() venster.cmdNieuweLeerling.PerformClick(),
-                                     Sub(dialoog)
-                                         dialoog.txtNieuweLeerling.Text = "KarelDoorman" & vbCrLf & "LiesbethList"
-                                         dialoog.txtWachtwoord.Text = "geheim"
-                                         dialoog.cmdOK.PerformClick()
-                                     End Sub)
+        NieuweLeerlingen("KarelDoorman" & vbCrLf & "LiesbethList", "geheim")
         Dim bytes = File.ReadAllBytes(Path.Combine(Map, "res", "Klas B", "KarelDoorman.Results"))
         Assert.Equal(75, bytes.Length)
         ' Klas B: guidance off initially, can be switched, not restarted, results stored.
@@ -188,16 +183,9 @@ Public Class HoofdvensterTests
 
     <Fact>
     Public Sub J9_ShortNamesAndPasswordsAreRefused()
-        Dim venster = Hoofdvenster()
         Kies("Klas B")
         For Each invoer As String() In {New String() {"Kort", "geheim"}, New String() {"LangeNaam", "1234"}}
-            Dim meldingen = Bedien(Of frmNieuweLeerling)(Sub() venster.cmdNieuweLeerling.PerformClick(),
-                                                         Sub(dialoog)
-                                                             dialoog.txtNieuweLeerling.Text = invoer(0)
-                                                             dialoog.txtWachtwoord.Text = invoer(1)
-                                                             dialoog.cmdOK.PerformClick()
-                                                         End Sub)
-            Assert.Equal(1, meldingen)
+            Assert.Equal(1, NieuweLeerlingen(invoer(0), invoer(1)))
         Next
         Assert.Empty(Directory.GetFiles(Path.Combine(Map, "res", "Klas B")))
     End Sub

@@ -80,12 +80,7 @@ Public Class LeerlingInstellingenTests
         Dim venster = Hoofdvenster()
         Dim regels As New frmLeerlingInstellingenWijzigen
         Kies("Klas B")
-        Bedien(Of frmNieuweLeerling)(Sub() venster.cmdNieuweLeerling.PerformClick(),
-                                     Sub(dialoog)
-                                         dialoog.txtNieuweLeerling.Text = "JanKorteweg" & vbCrLf & "FemkeSmit"
-                                         dialoog.txtWachtwoord.Text = "geheim123"
-                                         dialoog.cmdOK.PerformClick()
-                                     End Sub)
+        NieuweLeerlingen("JanKorteweg" & vbCrLf & "FemkeSmit", "geheim123")
         Dim femke As String = Path.Combine(Map, "res", "Klas B", "FemkeSmit.Results")
         Dim voor = File.ReadAllBytes(femke)
         Kies("Klas B", "FemkeSmit")

@@ -125,6 +125,16 @@ Public MustInherit Class WinCARDTest
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Makes students with Nieuwe leerling in the selected class; returns the message boxes answered.</summary>
+    Protected Function NieuweLeerlingen(ByVal namen As String, ByVal wachtwoord As String) As Integer
+        Return Bedien(Of frmNieuweLeerling)(Sub() Hoofdvenster().cmdNieuweLeerling.PerformClick(),
+                                            Sub(dialoog)
+                                                dialoog.txtNieuweLeerling.Text = namen
+                                                dialoog.txtWachtwoord.Text = wachtwoord
+                                                dialoog.cmdOK.PerformClick()
+                                            End Sub)
+    End Function
+
     ''' <summary>The text that a report of the main window shows.</summary>
     Protected Function Rapport(ByVal naam As String) As String
         Return Hoofdvenster().Controls.Find(naam, True)(0).Controls(0).Text
