@@ -22,9 +22,9 @@ Module Inlezen
                     iniBestand = IO.Path.GetFullPath(iniBestand)
                     Dim instellingsnaam As String = IO.Path.GetFileNameWithoutExtension(iniBestand)
 
-                    ' Two arguments with the same file name make Add throw. Entries added here get
-                    ' no results folder or students from this method.
-                    Instellingen.add(instellingsnaam,New Instelling(instellingsnaam, iniBestand))
+                    ' Read as a regular configuration, with its results folder and students. Of two
+                    ' arguments with the same file name the first is kept.
+                    VulInstelling(iniBestand,False)
                 End if
             Next i
         End With
@@ -86,8 +86,8 @@ Module Inlezen
                 Next
 
                 Dim textfile As String = INI_file.Lezen(iniFile, "GENERAL", "Text File")
-                If textfile <> "" Then
-                    Try
+                Try
+                    If textfile <> "" Then
                         textfile = IO.Path.GetFullPath(textfile)
                         Using leesbestand As New System.IO.StreamReader(textfile)
                             Dim lijn As String
@@ -95,25 +95,26 @@ Module Inlezen
                             Dim Hoofdmenu2 As Integer
                             Do
                                 lijn = leesbestand.ReadLine()
-                                If lijn.Length > 0 Then
+                                ' At the end of the file lijn is Nothing, which equals "".
+                                If lijn <> "" Then
                                     If lijn.First = "$" Then
                                         If lijn.Contains("[MAIN_MENUS]") Then
                                             ' Skip 15 menu lines; lines starting with "*" are not
                                             ' counted.
                                             For Hoofdmenu1 = 1 To 15
                                                 lijn = leesbestand.ReadLine()
-                                                If lijn.First = "*" Then Hoofdmenu1 = Hoofdmenu1 - 1
+                                                If lijn.StartsWith("*") Then Hoofdmenu1 = Hoofdmenu1 - 1
                                             Next
                                             ' The ToetsNamen index equals the test number, 0 to 8,
                                             ' as VulTreeView expects.
                                             nieuweInstelling.ToetsNamen = new List(of String)
                                             ' Take the next 9 lines as test names. Lines starting
-                                            ' with "*" are not counted, and empty lines are
-                                            ' counted but not added.
+                                            ' with "*" are not counted; an empty line is an empty
+                                            ' name, so the names keep their test numbers.
                                             For Hoofdmenu2 = 1 To 9
                                                 lijn = leesbestand.ReadLine()
-                                                If lijn.Length > 0 Then
-                                                    If lijn.First <> "*" Then
+                                                If lijn IsNot Nothing Then
+                                                    If Not lijn.StartsWith("*") Then
                                                         ' "&" characters are removed from test names before
                                                         ' display.
                                                         lijn = lijn.Replace("&", "")
@@ -128,33 +129,35 @@ Module Inlezen
                                 End If
                             Loop Until IsNothing(lijn)
                         End Using
-                    Catch ex As Exception
-                        nieuweInstelling.TextFile = INI_file.Lezen(iniFile, "GENERAL", "Text File")
-                        nieuweInstelling.GuidanceFile = INI_file.Lezen(iniFile, "GENERAL", "Guidance File")
-                        nieuweInstelling.StandardTechnicalProjection = INI_file.Lezen(iniFile, "GENERAL", "Standard Technical Projection")
-                        nieuweInstelling.InitialNonTechnicalViewSettings = INI_file.Lezen(iniFile, "GENERAL", "Initial Non-Technical View Settings")
-                        nieuweInstelling.InitialTechnicalViewsSettings = INI_file.Lezen(iniFile, "GENERAL", "Initial Technical Views Settings")
-                        nieuweInstelling.UsePastelColors = INI_file.Lezen(iniFile, "GENERAL", "Use Pastel Colors")
-                        nieuweInstelling.RotateOnExcercise = INI_file.Lezen(iniFile, "GENERAL", "Rotate On Excercise")
-                        nieuweInstelling.HiddenLinesInSection = INI_file.Lezen(iniFile, "GENERAL", "Hidden Lines In Section")
-                        nieuweInstelling.KeepMainWindowMaximized = INI_file.Lezen(iniFile, "GENERAL", "Keep Main Window Maximized")
-                        nieuweInstelling.MonopolizeSystem = INI_file.Lezen(iniFile, "GENERAL", "Monopolize System")
-                        nieuweInstelling.AllowStudentsToCreateNewFiles = INI_file.Lezen(iniFile, "NEW STUDENTS", "Allow Students to Create New Files")
-                        nieuweInstelling.GuidanceCanBeRestarted = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance can be restarted")
-                        nieuweInstelling.GuidanceCanBeSwitchedOnOrOff = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance can be switched on or off")
-                        nieuweInstelling.GuidanceIsOnInitially = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance is on initially")
-                        nieuweInstelling.TestResultsAreStored = INI_file.Lezen(iniFile, "NEW STUDENTS", "Test results are stored")
-                        Dim objectnummer As Integer
-                        Dim objectnaam As String = ""
-                        ' Reads File1, File2, ... until a key is missing. The empty name that ends
-                        ' the loop is also added as the last entry, and names are upper-cased.
-                        Do
-                            objectnummer = objectnummer + 1
-                            objectnaam = UCase(INI_file.Lezen(iniFile, "OBJECT FILES", "File" & objectnummer))
-                            nieuweInstelling.ObjectFile.Add(objectnaam)
-                        Loop Until objectnaam = ""
-                    End Try
-                End If
+                    End If
+                Catch ex As Exception
+                Finally
+                    ' The settings are read whether or not a text file is named and read.
+                    nieuweInstelling.TextFile = INI_file.Lezen(iniFile, "GENERAL", "Text File")
+                    nieuweInstelling.GuidanceFile = INI_file.Lezen(iniFile, "GENERAL", "Guidance File")
+                    nieuweInstelling.StandardTechnicalProjection = INI_file.Lezen(iniFile, "GENERAL", "Standard Technical Projection")
+                    nieuweInstelling.InitialNonTechnicalViewSettings = INI_file.Lezen(iniFile, "GENERAL", "Initial Non-Technical View Settings")
+                    nieuweInstelling.InitialTechnicalViewsSettings = INI_file.Lezen(iniFile, "GENERAL", "Initial Technical Views Settings")
+                    nieuweInstelling.UsePastelColors = INI_file.Lezen(iniFile, "GENERAL", "Use Pastel Colors")
+                    nieuweInstelling.RotateOnExcercise = INI_file.Lezen(iniFile, "GENERAL", "Rotate On Excercise")
+                    nieuweInstelling.HiddenLinesInSection = INI_file.Lezen(iniFile, "GENERAL", "Hidden Lines In Section")
+                    nieuweInstelling.KeepMainWindowMaximized = INI_file.Lezen(iniFile, "GENERAL", "Keep Main Window Maximized")
+                    nieuweInstelling.MonopolizeSystem = INI_file.Lezen(iniFile, "GENERAL", "Monopolize System")
+                    nieuweInstelling.AllowStudentsToCreateNewFiles = INI_file.Lezen(iniFile, "NEW STUDENTS", "Allow Students to Create New Files")
+                    nieuweInstelling.GuidanceCanBeRestarted = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance can be restarted")
+                    nieuweInstelling.GuidanceCanBeSwitchedOnOrOff = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance can be switched on or off")
+                    nieuweInstelling.GuidanceIsOnInitially = INI_file.Lezen(iniFile, "NEW STUDENTS", "Guidance is on initially")
+                    nieuweInstelling.TestResultsAreStored = INI_file.Lezen(iniFile, "NEW STUDENTS", "Test results are stored")
+                    Dim objectnummer As Integer
+                    Dim objectnaam As String = ""
+                    ' Reads File1, File2, ... until a key is missing. The empty name that ends
+                    ' the loop is also added as the last entry, and names are upper-cased.
+                    Do
+                        objectnummer = objectnummer + 1
+                        objectnaam = UCase(INI_file.Lezen(iniFile, "OBJECT FILES", "File" & objectnummer))
+                        nieuweInstelling.ObjectFile.Add(objectnaam)
+                    Loop Until objectnaam = ""
+                End Try
             Catch ex As Exception
             End Try
         End If
@@ -186,7 +189,7 @@ Module Inlezen
                             For toetsNummer = 0 To 8
                                 pogingSlot(toetsNummer) = FileReader.ReadUInt16
                                 If toetsNummer = 6 Then
-                                    eersteToets = FileReader.Read
+                                    eersteToets = FileReader.ReadByte
                                 End If
                             Next
                             ' After the slot numbers, fixed fields sit at offsets 30 to 43. From
@@ -203,10 +206,10 @@ Module Inlezen
                             If ThirdSlot1 = 0 And ThirdSlot2 = 0 Then
                                 leerlingPaar.Value.GuidanceStartFromStart = 1
                             End If
-                            leerlingPaar.Value.GuidanceIsOnInitially = FileReader.Read()
-                            leerlingPaar.Value.GuidanceCanBeSwitchedOnOrOff = FileReader.Read()
-                            leerlingPaar.Value.GuidanceCanBeRestarted = FileReader.Read()
-                            leerlingPaar.Value.TestResultsAreStored = FileReader.Read()
+                            leerlingPaar.Value.GuidanceIsOnInitially = FileReader.ReadByte()
+                            leerlingPaar.Value.GuidanceCanBeSwitchedOnOrOff = FileReader.ReadByte()
+                            leerlingPaar.Value.GuidanceCanBeRestarted = FileReader.ReadByte()
+                            leerlingPaar.Value.TestResultsAreStored = FileReader.ReadByte()
                             For toetsNummer = 0 To 8
                                 If pogingSlot(toetsNummer) <> 0 Then
                                     Dim volgendeToets As Integer = 0          'teller voor aantal pogingen bij die toets
@@ -225,10 +228,10 @@ Module Inlezen
                                         FileReader.BaseStream.Seek(volgende_slot * &HF, System.IO.SeekOrigin.Begin)
                                         tijdbegin = FileReader.ReadUInt32
                                         duur = FileReader.ReadUInt32
-                                        level = FileReader.Read
+                                        level = FileReader.ReadByte
                                         punten = FileReader.ReadUInt16
                                         aantalopgaven = FileReader.ReadUInt16
-                                        volgende_slot = FileReader.Read
+                                        volgende_slot = FileReader.ReadByte
                                         leerlingPaar.Value.Toetsen(CByte(toetsNummer)).Pogingen.Add(CByte(volgendeToets), New Poging(volgendeToets, level, tijdbegin, duur, CByte(punten), CByte(aantalopgaven)))
                                         volgendeToets = volgendeToets + 1
                                     Loop Until volgende_slot = 0

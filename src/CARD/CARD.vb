@@ -221,9 +221,9 @@ Namespace CARD
             Level = L
             ' CInt throws OverflowException for a stamp above Int32.MaxValue.
             TijdBegin = ConverteerTijd(CInt(TB))
-            ' The difference of the two packed stamps is decoded by its time fields only, so Duur
-            ' is in seconds.
-            Duur = AantalMinuten(CInt(TE - TB))
+            ' Both packed stamps are decoded first, so an attempt across a full minute, hour or
+            ' midnight gets its real length. Duur is in seconds.
+            Duur = CInt((ConverteerTijd(CInt(TE)) - TijdBegin).TotalSeconds)
             AantalGoed = AG
             AantalOpgaven = AO
         End Sub

@@ -8,7 +8,7 @@ Public Class RegelsTests
 
     ''' <summary>A stamp as WinCARD packs it: 2026-03-02 10:00:00 plus the given seconds.</summary>
     Private Shared Function Stempel(ByVal seconden As Integer) As Long
-        Return (46L << 25) Or (3L << 21) Or (2L << 16) Or (10L << 11) Or ((seconden \ 60) << 5) Or ((seconden Mod 60) \ 2)
+        Return (46L << 25) Or (3L << 21) Or (2L << 16) Or ((10L + seconden \ 3600) << 11) Or (((seconden \ 60) Mod 60) << 5) Or ((seconden Mod 60) \ 2)
     End Function
 
     Private Shared Function MaakToets(ByVal ParamArray pogingen() As Poging) As Toets
@@ -25,6 +25,8 @@ Public Class RegelsTests
         Dim poging As New Poging(0, 3, Stempel(0), Stempel(750), 9, 7)
         Assert.Equal(New Date(2026, 3, 2, 10, 0, 0), poging.TijdBegin)
         Assert.Equal(750, poging.Duur)
+        ' 10:59:50 to 11:00:10 crosses the hour.
+        Assert.Equal(20, New Poging(0, 1, Stempel(3590), Stempel(3610), 0, 0).Duur)
         Assert.Equal(8, poging.Score)
         Assert.Equal(0, New Poging(0, 1, Stempel(0), Stempel(0), 0, 0).Score)
         venster.cboNiveau.SelectedIndex = 0
@@ -89,8 +91,25 @@ Public Class RegelsTests
     <Fact>
     Public Sub Inlezen_IniArgumentsAndMissingResultsFolders()
         Instellingen(Path.Combine("ini", "Klas C.ini"), "res\Bestaat niet", "I", "E3")
-        Inlezen.IniFiles()
+        ' Klas B names no text file; the text file has an empty menu line and an empty third test name.
+        Dim iniB As String = Path.Combine(Map, "ini", "Klas B.ini")
+        File.WriteAllText(iniB, File.ReadAllText(iniB).Replace("Text File=WinCARD.txt" & vbLf, ""))
+        Dim tekst As String = Path.Combine(Map, "WinCARD.txt")
+        File.WriteAllText(tekst, File.ReadAllText(tekst).Replace("Menu3", "").Replace("Toets &C", ""))
+        ' KeesKoster's second attempt sits in slot 128.
+        Dim kees As String = Path.Combine(Map, "res", "Klas B", "KeesKoster.Results")
+        Resultaten(kees, "KeesKoster", {0, 1, 10, 9}, {0, 2, 10, 10})
+        Dim data = File.ReadAllBytes(kees)
+        ReDim Preserve data(129 * 15 - 1)
+        Array.Copy(data, 6 * 15, data, 128 * 15, 15)
+        data(5 * 15 + 13) = 128
+        File.WriteAllBytes(kees, data)
+        Assert.Equal(0, Bedien(Of Form)(Sub() Inlezen.IniFiles()))
         Assert.Equal({"Klas A", "Klas B", "Wincard"}, Inlezen.Instellingen.Keys.OrderBy(Function(k) k))
+        Assert.Equal("GUID1.txt", Inlezen.Instellingen("Klas B").GuidanceFile)
+        Assert.Equal({"Toets A", "Toets B", "", "Toets D"}, Inlezen.Instellingen("Klas A").ToetsNamen.Take(4))
+        Assert.Equal(9, Inlezen.Instellingen("Klas A").ToetsNamen.Count)
+        Assert.Equal(10, Inlezen.Instellingen("Klas B").Leerlingen("KeesKoster").Toetsen(0).Pogingen(1).AantalGoed)
 
         Dim toepassing = CARDResults.My.MyProject.Application
         Dim opdrachtregel = GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
@@ -102,6 +121,7 @@ Public Class RegelsTests
         End Try
         Assert.Equal({"Klas B"}, Inlezen.Instellingen.Keys)
         Assert.Equal(Path.Combine(Map, "ini", "Klas B.ini"), Inlezen.Instellingen("Klas B").Bestand.Replace("\", "/"))
+        Assert.True(Inlezen.Instellingen("Klas B").Leerlingen.ContainsKey("KeesKoster"))
     End Sub
 
     <Fact>
