@@ -310,7 +310,8 @@ Partial Public Class frmInstellingenWijzigen
                     Leesregel = reader.ReadLine
                 End While
 
-                If Not reader.EndOfStream Then
+                ' Blank lines were taken above, so only a blank last line is skipped here.
+                If Leesregel <> "" Then
 
                     If Leesregel.First = "$" Then
 
@@ -330,7 +331,7 @@ Partial Public Class frmInstellingenWijzigen
             End While
 
             ' Stores the last key, which the loop only collects and never adds.
-            TekstenTekstDictionary.Add(Sleutel, TeKleurenTekst + Leesregel)
+            TekstenTekstDictionary.Add(Sleutel, TeKleurenTekst)
 
         End Using
 

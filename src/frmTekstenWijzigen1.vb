@@ -27,7 +27,8 @@ Public Class frmTekstenWijzigen1
                     NVar = reader.ReadLine()
                 End While
 
-                If Not reader.EndOfStream Then
+                ' Blank lines were taken above, so only a blank last line is skipped here.
+                If NVar <> "" Then
 
 
                     If Not NVar.First = "$" Then
@@ -50,9 +51,8 @@ Public Class frmTekstenWijzigen1
                 End If
             Loop Until reader.EndOfStream
 
-            ' The loop never handles the line that ends the stream, so the last line is appended
-            ' here to the last key's text, with no newline before it.
-            TempDictonary.Add(MVar, TekstEen & NVar)
+            ' The loop only collects the last key's text and never adds it.
+            TempDictonary.Add(MVar, TekstEen)
 
         End Using
         Return TempDictonary

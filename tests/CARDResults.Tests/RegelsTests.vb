@@ -159,10 +159,12 @@ Public Class RegelsTests
     <Fact>
     Public Sub TekstFileInlezen_KeepsBlankLinesAndTheLastText()
         Dim bestand As String = Path.Combine(Map, "WinCARD-9.txt")
-        File.WriteAllText(bestand, "$   [EEN]" & vbLf & "regel 1" & vbLf & vbLf & "regel 2" & vbLf & "$   [TWEE]" & vbLf & "laatste")
+        File.WriteAllText(bestand, "$   [EEN]" & vbLf & "regel 1" & vbLf & vbLf & "regel 2" & vbLf & "$   [TWEE]" & vbLf & "voorlaatste" & vbLf & "laatste")
         Dim teksten = New frmInstellingenWijzigen().TekstFileInlezen(bestand)
         Assert.Equal("regel 1" & vbCrLf & vbCrLf & "regel 2", teksten("EEN"))
-        Assert.Equal("laatste", teksten("TWEE"))
+        Assert.Equal("voorlaatste" & vbCrLf & "laatste", teksten("TWEE"))
+        ' The older editor reads the same texts.
+        Assert.Equal(teksten, New frmTekstenWijzigen1().InlezenFile(bestand))
     End Sub
 
     <Fact>
