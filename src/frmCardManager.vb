@@ -550,6 +550,7 @@ Partial Friend Class frmCardManager
     Function LeerlingVerplaatsen(ByVal NaamOudeInstelling, ByVal NaamNieuweInstelling, ByVal NaamLeerling) As Boolean
         If Instellingen.Item(NaamNieuweInstelling).Leerlingen.ContainsKey(NaamLeerling) Then
             MsgBox("Naam bestaat al")
+            Return False
         Else
             Dim ResultaatNieuweMap
             Dim PadEnNaamOudeLeerling As String
@@ -601,6 +602,8 @@ Partial Friend Class frmCardManager
             Dim loc As Point = Destination.PointToClient(New Point(e.X, e.Y))
             ' Get the destination node.
             DestinationNode = CType(sender, TreeView).GetNodeAt(loc)
+            ' A drop below the last node hits no node and moves nothing.
+            If DestinationNode Is Nothing Then Exit Sub
 
             ' A drop on a student or attempt node is redirected up to its class, so the move
             ' target is always a level 0 node.

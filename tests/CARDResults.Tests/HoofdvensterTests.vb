@@ -242,6 +242,22 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
+    Public Sub J11_ADropOnEmptySpaceOrOnAClassWithTheSameNameMovesNothing()
+        Resultaten(Path.Combine("res", "Klas B", "JanJansen.Results"), "JanJansen")
+        Dim venster = Hoofdvenster()
+        Dim slepen = Function(punt As Point)
+                         Dim scherm = venster.TreeView1.PointToScreen(punt)
+                         Return New DragEventArgs(New DataObject(Knoop("Klas A", "JanJansen")), 0, scherm.X, scherm.Y, DragDropEffects.Move, DragDropEffects.Move)
+                     End Function
+        venster.TreeView_DragDrop(venster.TreeView1, slepen(New Point(5, venster.TreeView1.ClientSize.Height - 5)))
+        Dim doel = Knoop("Klas B")
+        Assert.Equal(1, Bedien(Of Form)(Sub() venster.TreeView_DragDrop(venster.TreeView1, slepen(New Point(doel.Bounds.X + 2, doel.Bounds.Y + 2)))))
+        Assert.NotNull(Knoop("Klas A", "JanJansen"))
+        Assert.Single(doel.Nodes.Cast(Of TreeNode).Where(Function(k) k.Text = "JanJansen"))
+        Assert.True(File.Exists(Path.Combine(Map, "res", "Klas A", "JanJansen.Results")))
+    End Sub
+
+    <Fact>
     Public Sub J12_TheRightClickMenuActsOnTheSelectedNode()
         Dim venster = Hoofdvenster()
         Kies("Klas A")
