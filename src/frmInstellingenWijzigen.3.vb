@@ -370,7 +370,8 @@ Partial Public Class frmInstellingenWijzigen
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxTekstenTekstFileGewijzigd.TextChanged
         ' Every keystroke is stored under the selected key at once; there is no separate commit
-        ' step. With no key selected, SelectedItem is Nothing and the dictionary lookup throws.
+        ' step. With no key selected there is nothing to store it under.
+        If ListBoxSleutelsTekstFileGewijzigd.SelectedItem Is Nothing Then Exit Sub
         TekstenTekstFileGewijzigd.Item(ListBoxSleutelsTekstFileGewijzigd.SelectedItem) = TextBoxTekstenTekstFileGewijzigd.Text
     End Sub
 
@@ -406,6 +407,8 @@ Partial Public Class frmInstellingenWijzigen
 
         Dim KeySelect As Object
         KeySelect = ListBoxSleutelsTekstFileOrigineel.SelectedItem
+        ' Clearing the list leaves no key selected.
+        If KeySelect Is Nothing Then Exit Sub
 
         TextBoxTekstenTekstFileOrgineel.Text = TekstenTekstFileOrgineel.Item(KeySelect)
 
@@ -422,6 +425,7 @@ Partial Public Class frmInstellingenWijzigen
 
         Dim KeySelect As Object
         KeySelect = ListBoxSleutelsTekstFileGewijzigd.SelectedItem()
+        If KeySelect Is Nothing Then Exit Sub
 
         TextBoxTekstenTekstFileGewijzigd.Text = TekstenTekstFileGewijzigd.Item(KeySelect)
 

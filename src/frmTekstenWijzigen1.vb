@@ -125,6 +125,8 @@ Public Class frmTekstenWijzigen1
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
         Dim TekstKeuzeVar = ListBox2.SelectedItem
+        ' Clearing the list leaves no key selected.
+        If TekstKeuzeVar Is Nothing Then Exit Sub
 
         TextBox2.Text = TekstTeVertalenFile(TekstKeuzeVar)
 
@@ -176,10 +178,11 @@ Public Class frmTekstenWijzigen1
                 VertaaldeTekst = TekstTeVertalenFile
 
                 ' The output follows the original file's key order. Keys found only in the
-                ' translation are dropped, and a key missing from it throws here, so Aanvullen
-                ' must have added new keys first.
+                ' translation are dropped, and keys missing from it are skipped until Aanvullen
+                ' adds them.
                 For Each dictentry As KeyValuePair(Of String, String) In TekstOrigineleFile
                     Dim sleutel, teken As String
+                    If Not VertaaldeTekst.ContainsKey(dictentry.Key) Then Continue For
 
                     sleutel = "$   [" & dictentry.Key.ToString & "]"
                     teken = VertaaldeTekst(dictentry.Key)
@@ -220,7 +223,9 @@ Public Class frmTekstenWijzigen1
     End Sub
 
     Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
-        ' Every edit goes straight into the translation dictionary that Bewaren writes.
+        ' Every edit goes straight into the translation dictionary that Bewaren writes, under the
+        ' selected key.
+        If ListBox2.SelectedItem Is Nothing Then Exit Sub
         TekstTeVertalenFile(ListBox2.SelectedItem) = TextBox2.Text
     End Sub
 

@@ -110,6 +110,9 @@ Public Class KlasInstellingenTests
 
                       dialoog.ListBoxSleutelsTekstFileGewijzigd.SelectedItem = "EINDE"
                       dialoog.TextBoxTekstenTekstFileGewijzigd.Text = "Vaarwel"
+                      ' Synchronising clears the selection; a text typed without a key is stored nowhere.
+                      dialoog.cmdTekstbestandSynchroniceren.PerformClick()
+                      dialoog.TextBoxTekstenTekstFileGewijzigd.Text = "zonder sleutel"
                       Bedien(Of Form)(Sub() dialoog.cmdTekstBestandBewaren.PerformClick(), Sub(bestand) KiesBestand(bestand))
                   End Sub)
         Dim opgeslagen = New frmInstellingenWijzigen().TekstFileInlezen(Path.Combine(Map, "WinCARD-2.txt"))
@@ -117,6 +120,23 @@ Public Class KlasInstellingenTests
         Assert.Equal("Vaarwel", opgeslagen("EINDE"))
         Assert.Equal(4, opgeslagen.Count)
         Assert.Contains("[OUD]", File.ReadAllText(Path.Combine(Map, "WinCARD-2.bak")))
+    End Sub
+
+    <Fact>
+    Public Sub TekstenWijzigen1_StoresNoTextWithoutAKeyAndSavesWithoutTheMissingKeys()
+        Dim vertaling As String = Path.Combine(Map, "WinCARD-2.txt")
+        File.WriteAllText(vertaling, "$   [TITEL]" & vbLf & "Vertaald" & vbLf & "$   [OUD]" & vbLf & "weg")
+        Dim editor As New frmTekstenWijzigen1
+        editor.Show()
+        editor.OpenFileDialog1.InitialDirectory = Map
+        Bedien(Of Form)(Sub() editor.cmdKiesBestand.PerformClick(), Sub(bestand) KiesBestand(bestand, "WinCARD-2.txt"))
+        editor.ListBox2.SelectedItem = "OUD"
+        editor.cmdOpschonen.PerformClick()
+        editor.TextBox2.Text = "zonder sleutel"
+        Bedien(Of Form)(Sub() editor.cmdBewaren.PerformClick(), Sub(bestand) KiesBestand(bestand))
+        Dim opgeslagen = New frmInstellingenWijzigen().TekstFileInlezen(vertaling)
+        Assert.Equal({"TITEL"}, opgeslagen.Keys)
+        Assert.Equal("Vertaald", opgeslagen("TITEL"))
     End Sub
 
     <Fact>
