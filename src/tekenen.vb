@@ -72,10 +72,14 @@ Friend Module Tekenen
         Dim Ft As New Font(F, TekstHoogte, FontStyle.Regular, GraphicsUnit.Pixel)
         Dim G As Graphics = Graphics.FromImage(Plaatje.Image)
         G.DrawString(Tekst, Ft, System.Drawing.Brushes.Black, fx, fy)
+        G.Dispose()
+        Ft.Dispose()
+        F.Dispose()
     End Sub
 
+    ' Saved in the working folder, the WinCARD folder that the program writes its files to.
     Sub Bewaren(ByVal Plaatje As System.Windows.Forms.PictureBox)
-        Plaatje.Image.Save("c:\myimage.jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+        Plaatje.Image.Save(IO.Path.GetFullPath("myimage.jpg"), System.Drawing.Imaging.ImageFormat.Jpeg)
     End Sub
 
 End Module
