@@ -26,72 +26,73 @@ Partial Friend Class frmCardManager
 
         ''Nu gaan we in Binaire files voor
 
-        Dim read As New IO.BinaryReader(IO.File.Open(filenaam, IO.FileMode.Open))
+        Using read As New IO.BinaryReader(IO.File.Open(filenaam, IO.FileMode.Open))
 
-        ' voor imi only:
-        Dim Totaal(12) As Integer ''dimensioneert alle tellers
-        Dim filepos As Long
+            ' voor imi only:
+            Dim Totaal(12) As Integer ''dimensioneert alle tellers
+            Dim filepos As Long
 
-        ''leest eerst de welbekende tellers.
-        For i As Integer = 0 To 6
-            Totaal(i) = read.ReadUInt16
-        Next
-        Dim dummy As Byte
-        dummy = read.Read ''Leest een VT_UI1 NA 7 UShorts
+            ''leest eerst de welbekende tellers.
+            For i As Integer = 0 To 6
+                Totaal(i) = read.ReadUInt16
+            Next
+            Dim dummy As Byte
+            dummy = read.Read ''Leest een VT_UI1 NA 7 UShorts
 
-        For i As Integer = 6 To 12
-            Totaal(i) = read.ReadUInt16
-        Next
-        dummy = read.Read ''Leest een VT_UI1
+            For i As Integer = 6 To 12
+                Totaal(i) = read.ReadUInt16
+            Next
+            dummy = read.Read ''Leest een VT_UI1
 
-        Dim nvt As Long
-        Dim avail As Long
-        Dim sVT As Integer
-        Dim start As Long
-        Dim full As Long
-        Dim fromgrp As Integer
-        Dim dummy3 As Byte
-        Dim DayOfWeek As Byte
-        Dim Month As Byte
-        Dim Day As Byte
-        Dim Hours As Byte
-        Dim Minutes As Byte
-        Dim Seconds As Byte
+            Dim nvt As Long
+            Dim avail As Long
+            Dim sVT As Integer
+            Dim start As Long
+            Dim full As Long
+            Dim fromgrp As Integer
+            Dim dummy3 As Byte
+            Dim DayOfWeek As Byte
+            Dim Month As Byte
+            Dim Day As Byte
+            Dim Hours As Byte
+            Dim Minutes As Byte
+            Dim Seconds As Byte
 
 
-        filepos = read.ReadUInt32
+            filepos = read.ReadUInt32
 
-        Dim maxpos As Long
-        Dim posinc As Long
-        Dim threshold As Integer
-        Dim inchartbl As Integer
+            Dim maxpos As Long
+            Dim posinc As Long
+            Dim threshold As Integer
+            Dim inchartbl As Integer
 
-        full = read.ReadUInt32
-        avail = read.ReadUInt32
-        sVT = read.ReadUInt16 ''vlak 224
-        dummy = read.Read
+            full = read.ReadUInt32
+            avail = read.ReadUInt32
+            sVT = read.ReadUInt16 ''vlak 224
+            dummy = read.Read
 
-        fromgrp = read.ReadUInt16
-        start = read.ReadUInt32()
-        DayOfWeek = read.Read()
-        Day = read.Read()
-        Month = read.Read()
-        Hours = read.Read()
-        nvt = read.ReadUInt32()
-        Minutes = read.Read()
-        maxpos = read.ReadUInt32
-        posinc = read.ReadUInt32
-        dummy3 = read.Read()
-        threshold = read.ReadUInt16
-        inchartbl = read.ReadUInt16
-        Seconds = read.Read()
-        dummy = read.Read
+            fromgrp = read.ReadUInt16
+            start = read.ReadUInt32()
+            DayOfWeek = read.Read()
+            Day = read.Read()
+            Month = read.Read()
+            Hours = read.Read()
+            nvt = read.ReadUInt32()
+            Minutes = read.Read()
+            maxpos = read.ReadUInt32
+            posinc = read.ReadUInt32
+            dummy3 = read.Read()
+            threshold = read.ReadUInt16
+            inchartbl = read.ReadUInt16
+            Seconds = read.Read()
+            dummy = read.Read
 
-        ''Stop maar weer.
-        read.BaseStream.Seek(75, IO.SeekOrigin.Begin)
+            ''Stop maar weer.
+            read.BaseStream.Seek(75, IO.SeekOrigin.Begin)
 
-        ''Ah veel te moeilijk, ik pak het ex. version
-        read.Close()
+            ''Ah veel te moeilijk, ik pak het ex. version
+            read.Close()
+        End Using
 
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -112,6 +113,7 @@ Partial Friend Class frmCardManager
         ' A fresh bitmap sized to the current picture box on every redraw, so the drawing follows
         ' resizing of the splitters.
         Dim Bitmap1 = New System.Drawing.Bitmap(PictureBox1.Width, PictureBox1.Height)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Bitmap1
 
         Dim Titel As String
@@ -194,6 +196,7 @@ Partial Friend Class frmCardManager
         Dim Gemiddelde As String
 
         Dim Bitmap1 = New System.Drawing.Bitmap(PictureBox1.Width, PictureBox1.Height)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Bitmap1
         Call WisAlles(Me.PictureBox1)
 
@@ -257,6 +260,7 @@ Partial Friend Class frmCardManager
     End Sub
     Public Sub TekenStudentVoortgang()
         Dim Bitmap1 = New System.Drawing.Bitmap(PictureBox1.Width, PictureBox1.Height)
+        If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
         PictureBox1.Image = Bitmap1
         Dim ResultaatVoortgang As New List(Of CARD.VoortgangLeerling)
         Dim NaamInstelling As String
@@ -527,7 +531,8 @@ Partial Friend Class frmCardManager
             End If
         End If
         ' Returns True even when the directory was kept or could not be deleted, because the
-        ' settings file is already gone.
+        ' settings file is already gone; the class no longer counts as a user of its directory.
+        Instellingen.Remove(Naam)
         Return True
     End Function
     Function LeerlingVerwijderen(ByVal NaamInstelling, ByVal NaamLeerling) As Boolean

@@ -190,7 +190,7 @@ Partial Public Class frmInstellingenWijzigen
                     Dim BackupFileNaamOrigineel As String
                     BackupFileNaamOrigineel = BackupFileNaam
                     Dim Teller As Integer = 1
-                    While (FileIO.FileSystem.FileExists(BackupFileNaam))
+                    While (FileIO.FileSystem.FileExists(functie + "\" + BackupFileNaam))
                         BackupFileNaam = BackupFileNaamOrigineel & "(" & Teller & ")"
                         Teller += 1
                     End While

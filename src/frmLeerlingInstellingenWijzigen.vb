@@ -245,7 +245,7 @@ Public Class frmLeerlingInstellingenWijzigen
 
     Private Sub txtNaamLeerling_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtNaamLeerling.TextChanged
         If txtNaamLeerling.Text.Count > 0 Then
-            If (System.IO.Path.GetInvalidFileNameChars.Contains(txtNaamLeerling.Text.Last)) Then
+            If txtNaamLeerling.Text.IndexOfAny(System.IO.Path.GetInvalidFileNameChars) >= 0 Then
                 txtNaamLeerling.BackColor = Color.Yellow
             Else
                 txtNaamLeerling.BackColor = Color.White

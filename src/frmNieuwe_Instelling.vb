@@ -55,7 +55,7 @@ Partial Public Class frmNieuwe_Instelling
 
     Private Sub txtNaam_TextChanged(sender As Object, e As EventArgs) Handles txtNaam.TextChanged
         If txtNaam.Text.Count > 0 Then
-            If IO.Path.GetInvalidFileNameChars().Contains(txtNaam.Text.Last) Then
+            If txtNaam.Text.IndexOfAny(IO.Path.GetInvalidFileNameChars()) >= 0 Then
                 txtNaam.BackColor = Color.Yellow
 
             Else

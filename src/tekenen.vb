@@ -13,6 +13,7 @@ Friend Module Tekenen
         Try
             Dim g As Graphics = Graphics.FromImage(Plaatje.Image)
             g.Clear(Color.White)
+            g.Dispose()
         Catch
         End Try
     End Sub
@@ -39,6 +40,8 @@ Friend Module Tekenen
         Dim r As New RectangleF(x + borderwidth / 2, y + borderwidth / 2, _
                                 width - borderwidth, height - borderwidth)
         g.FillRectangle(b, r)
+        p.Dispose()
+        g.Dispose()
     End Sub
 
     ' Tekent een lijn, coordinaten x1, y1, x2, y2, om getekend te worden in Plaatje
@@ -54,6 +57,8 @@ Friend Module Tekenen
         Dim p As New Pen(Color.Black, 1)
         Dim g As Graphics = Graphics.FromImage(Plaatje.Image)
         g.DrawLine(p, fx1, fy1, fx2, fy2)
+        p.Dispose()
+        g.Dispose()
     End Sub
 
     ' Schrijft een tekst, coordinaten x, y, Tekst in Plaatje
