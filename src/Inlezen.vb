@@ -20,7 +20,6 @@ Module Inlezen
                     iniBestand = Right(iniBestand, iniBestand.Length - InStr(iniBestand, "="))
                     ' Relative paths resolve against the current directory.
                     iniBestand = IO.Path.GetFullPath(iniBestand)
-                    Dim instellingsnaam As String = IO.Path.GetFileNameWithoutExtension(iniBestand)
 
                     ' Read as a regular configuration, with its results folder and students. Of two
                     ' arguments with the same file name the first is kept.
