@@ -437,7 +437,7 @@ Partial Friend Class frmCardManager
         End If
     End Function
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCardManager_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Open()
     End Sub
     Private Sub SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _

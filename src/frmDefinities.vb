@@ -1,6 +1,6 @@
 Public Class frmDefinities
 
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxOnderwerp.SelectedIndexChanged
+    Private Sub ListBoxOnderwerp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxOnderwerp.SelectedIndexChanged
         ' zie ook de Resources-editor.
 
         Dim strIniFileMetCommentaar As String

@@ -166,7 +166,7 @@ Partial Public Class frmInstellingenWijzigen
 
 #Region " Tabblad TEKSTEN "
 
-    Private Sub cmdBewaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstBestandBewaren.Click
+    Private Sub cmdTekstBestandBewaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstBestandBewaren.Click
 
         ' An unset String (Nothing) equals "" in VB, so this also stops saving before any file to
         ' translate was opened or created.
@@ -232,7 +232,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Sub
 
-    Private Sub cmdKiesBestand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstBestandKiesBestand.Click
+    Private Sub cmdTekstBestandKiesBestand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstBestandKiesBestand.Click
 
         OpenFileDialog1.Filter = "Tekst bestanden (WinCARD*.txt) |WinCARD*.txt| Backup bestanden (*.bak) | *.bak; *.bak(*)|All files (*.*)|*.*"
         OpenFileDialog1.InitialDirectory = System.IO.Path.GetFullPath(".")
@@ -259,7 +259,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Sub
 
-    Private Sub TabBlad2(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageTeksten.Enter
+    Private Sub TabPageTeksten_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageTeksten.Enter
 
         If Not tekstFileIngelezen Then
 
@@ -339,7 +339,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Function
 
-    Private Sub cmdAanvullen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstbestandSynchroniceren.Click
+    Private Sub cmdTekstbestandSynchroniceren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstbestandSynchroniceren.Click
 
         Dim Sleutel As Object
         Dim Van As Object
@@ -368,7 +368,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxTekstenTekstFileGewijzigd.TextChanged
+    Private Sub TextBoxTekstenTekstFileGewijzigd_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxTekstenTekstFileGewijzigd.TextChanged
         ' Every keystroke is stored under the selected key at once; there is no separate commit
         ' step. With no key selected there is nothing to store it under.
         If ListBoxSleutelsTekstFileGewijzigd.SelectedItem Is Nothing Then Exit Sub
@@ -403,7 +403,7 @@ Partial Public Class frmInstellingenWijzigen
     ''' Selecting a key here selects the same key in the translation list, so both text boxes show
     ''' one entry.
     ''' </summary>
-    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSleutelsTekstFileOrigineel.SelectedIndexChanged
+    Private Sub ListBoxSleutelsTekstFileOrigineel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSleutelsTekstFileOrigineel.SelectedIndexChanged
 
         Dim KeySelect As Object
         KeySelect = ListBoxSleutelsTekstFileOrigineel.SelectedItem
@@ -421,7 +421,7 @@ Partial Public Class frmInstellingenWijzigen
     ''' <summary>
     ''' Mirror of the handler above, keeping the original list on the same key.
     ''' </summary>
-    Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSleutelsTekstFileGewijzigd.SelectedIndexChanged
+    Private Sub ListBoxSleutelsTekstFileGewijzigd_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxSleutelsTekstFileGewijzigd.SelectedIndexChanged
 
         Dim KeySelect As Object
         KeySelect = ListBoxSleutelsTekstFileGewijzigd.SelectedItem()
@@ -501,7 +501,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Function
 
-    Private Sub TabBlad3(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageGeavanceerdeInstellingen.Enter
+    Private Sub TabPageGeavanceerdeInstellingen_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageGeavanceerdeInstellingen.Enter
 
         If Not iniFileIngelezen Then
             TextBoxIniFile.Text = AlgemeneFileInlezen(IniFileBestandsNaam)
@@ -553,7 +553,7 @@ Partial Public Class frmInstellingenWijzigen
 
 #Region " Tabblad STURING "
 
-    Private Sub TabBlad4(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageSturing.Enter
+    Private Sub TabPageSturing_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabPageSturing.Enter
         If Not SturingFileIngelezen Then
             ' A relative guidance file name is resolved against the working directory.
             TextBoxSturing.Text = AlgemeneFileInlezen(Instelling.GuidanceFile)
@@ -571,7 +571,7 @@ Partial Public Class frmInstellingenWijzigen
 
 #Region " Tabblad OBJECTEN "
 
-    Private Sub TabBlad5(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageObjecten.Enter
+    Private Sub TabPageObjecten_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabPageObjecten.Enter
 
         If Not ObjectenFilesIngelezen Then
             Dim PathObjectenFiles As String
@@ -648,7 +648,7 @@ Partial Public Class frmInstellingenWijzigen
 
     End Sub
 
-    Private Sub cmdBewaren_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBewaren.Click
+    Private Sub cmdBewaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBewaren.Click
         InstellingBewaren()
     End Sub
 

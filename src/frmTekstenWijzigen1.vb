@@ -58,7 +58,7 @@ Public Class frmTekstenWijzigen1
         Return TempDictonary
     End Function
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTekstenWijzigen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' A relative name resolves against the current working directory.
         OrgineleFile = "WinCARD.txt"
         OrgineleFile = System.IO.Path.GetFullPath(OrgineleFile)
@@ -136,7 +136,7 @@ Public Class frmTekstenWijzigen1
     End Sub
 
 
-    Private Sub smdBewareb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBewaren.Click
+    Private Sub cmdBewaren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBewaren.Click
 
 
         SaveFileDialog1.Filter = "Tekst bestanden (*.txt)| *.txt"
