@@ -12,7 +12,7 @@ Module Inlezen
         Dim i As Integer
         With My.Application.CommandLineArgs
             For i = 0 To .Count - 1
-                Dim iniBestand As String = CStr(.Item(i))
+                Dim iniBestand As String = .Item(i)
                 ' Arguments take the form INI=path, with the prefix in any case.
                 If UCase(Left(iniBestand, 3)) = "INI" Then    'INI files read from command_Line
                     ' The text after the first "=" is the path, e.g. "ini=conf\a.ini" gives
@@ -211,7 +211,7 @@ Module Inlezen
                             leerlingPaar.Value.TestResultsAreStored = FileReader.ReadByte()
                             For toetsNummer = 0 To 8
                                 If pogingSlot(toetsNummer) <> 0 Then
-                                    Dim volgendeToets As Integer = 0          'teller voor aantal pogingen bij die toets
+                                    Dim pogingNummer As Integer = 0          'teller voor aantal pogingen bij die toets
                                     Dim volgende_slot As Integer = pogingSlot(toetsNummer)
                                     leerlingPaar.Value.Toetsen.Add(CByte(toetsNummer), New Toets(toetsNummer))
                                     Do
@@ -231,8 +231,8 @@ Module Inlezen
                                         punten = FileReader.ReadUInt16
                                         aantalopgaven = FileReader.ReadUInt16
                                         volgende_slot = FileReader.ReadByte
-                                        leerlingPaar.Value.Toetsen(CByte(toetsNummer)).Pogingen.Add(CByte(volgendeToets), New Poging(volgendeToets, level, tijdbegin, duur, CByte(punten), CByte(aantalopgaven)))
-                                        volgendeToets = volgendeToets + 1
+                                        leerlingPaar.Value.Toetsen(CByte(toetsNummer)).Pogingen.Add(CByte(pogingNummer), New Poging(pogingNummer, level, tijdbegin, duur, CByte(punten), CByte(aantalopgaven)))
+                                        pogingNummer = pogingNummer + 1
                                     Loop Until volgende_slot = 0
                                 End If
                             Next
@@ -256,30 +256,30 @@ Module Inlezen
         frmCardManager.TreeView1.Nodes.Clear()
 
         For Each instellingPaar As KeyValuePair(Of String, Instelling) In Instellingen
-            Dim Template = frmCardManager.TreeView1.Nodes.Add(instellingPaar.Key)
+            Dim instellingKnoop = frmCardManager.TreeView1.Nodes.Add(instellingPaar.Key)
             If instellingPaar.Value.Template Then
-                Template.ForeColor = Color.DarkSlateGray
-                Template.ToolTipText = "Bestand is een Template"
+                instellingKnoop.ForeColor = Color.DarkSlateGray
+                instellingKnoop.ToolTipText = "Bestand is een Template"
             End If
             For Each leerlingPaar As KeyValuePair(Of String, Leerling) In instellingPaar.Value.Leerlingen
-                Dim Student = frmCardManager.TreeView1.Nodes(Template.Index).Nodes.Add(leerlingPaar.Value.Naam)
+                Dim leerlingKnoop = frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes.Add(leerlingPaar.Value.Naam)
                 If Not leerlingPaar.Value.file_naam_niet_gewijzigd Then
-                    Student.ForeColor = Color.Brown
-                    Student.ToolTipText = "Bestand is gewijzigd"
+                    leerlingKnoop.ForeColor = Color.Brown
+                    leerlingKnoop.ToolTipText = "Bestand is gewijzigd"
                 End If
                 For Each toetsPaar As KeyValuePair(Of Byte, Toets) In leerlingPaar.Value.Toetsen
                     ' ToetsNamen must hold a name at the index of every test number found in the
                     ' results file.
-                    Dim Toets1 = frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes.Add(instellingPaar.Value.ToetsNamen.Item(toetsPaar.Value.Nummer))
+                    Dim toetsKnoop = frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes.Add(instellingPaar.Value.ToetsNamen.Item(toetsPaar.Value.Nummer))
                     For Each pogingPaar As KeyValuePair(Of Byte, Poging) In toetsPaar.Value.Pogingen
                         ' Attempt numbers start at 0 and follow the order of the chain.
-                        Dim Poging1 = frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes.Add("Poging: " & pogingPaar.Key)
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add("Aantal Goed: " & pogingPaar.Value.AantalGoed)
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add(("Aantal opgaven: " & pogingPaar.Value.AantalOpgaven))
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add("TijdBegin: " & pogingPaar.Value.TijdBegin)
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add("Duur: " & pogingPaar.Value.Duur & " seconde")
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add("Niveau: " & pogingPaar.Value.Level)
-                        frmCardManager.TreeView1.Nodes(Template.Index).Nodes(Student.Index).Nodes(Toets1.Index).Nodes(Poging1.Index).Nodes.Add("Score bij dat Niveau: " & pogingPaar.Value.Score)
+                        Dim pogingKnoop = frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes.Add("Poging: " & pogingPaar.Key)
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add("Aantal Goed: " & pogingPaar.Value.AantalGoed)
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add(("Aantal opgaven: " & pogingPaar.Value.AantalOpgaven))
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add("TijdBegin: " & pogingPaar.Value.TijdBegin)
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add("Duur: " & pogingPaar.Value.Duur & " seconde")
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add("Niveau: " & pogingPaar.Value.Level)
+                        frmCardManager.TreeView1.Nodes(instellingKnoop.Index).Nodes(leerlingKnoop.Index).Nodes(toetsKnoop.Index).Nodes(pogingKnoop.Index).Nodes.Add("Score bij dat Niveau: " & pogingPaar.Value.Score)
                     Next
                 Next
             Next

@@ -106,9 +106,9 @@ Partial Friend Class frmCardManager
     End Sub
 
     Public Sub TekenStudentdiagram()
-        Dim ResultaatFile As String
+        Dim Schaalwaarde As String
 
-        Dim objData As Object
+        Dim Maximum As Object
 
         ' A fresh bitmap sized to the current picture box on every redraw, so the drawing follows
         ' resizing of the splitters.
@@ -127,11 +127,11 @@ Partial Friend Class frmCardManager
         Dim ResultaatInstelling As New List(Of CARD.ResultaatInstelling)
 
         Titel = TreeView1.SelectedNode.Text
-        For Each LR As KeyValuePair(Of String, CARD.Leerling) In Instellingen.Item(Titel).Leerlingen
+        For Each LeerlingPaar As KeyValuePair(Of String, CARD.Leerling) In Instellingen.Item(Titel).Leerlingen
             Dim ResultaatLijn As New CARD.ResultaatInstelling
 
-            ResultaatLijn.Naam = LR.Value.Naam
-            ResultaatLijn.ScoreGecorrigeerd = (LR.Value.ScoreGecorrigeerd)
+            ResultaatLijn.Naam = LeerlingPaar.Value.Naam
+            ResultaatLijn.ScoreGecorrigeerd = (LeerlingPaar.Value.ScoreGecorrigeerd)
 
             ResultaatInstelling.Add(ResultaatLijn)
         Next
@@ -149,7 +149,7 @@ Partial Friend Class frmCardManager
         Me.ReportViewerKlas.RefreshReport()
 
         ' Element 11 is the axis maximum; elements 0..10 are the bar values.
-        objData = Instellingen.Item(Titel).StudentDiagram(11)
+        Maximum = Instellingen.Item(Titel).StudentDiagram(11)
 
         StartX = 10
         EinddiagramX = 110
@@ -161,22 +161,22 @@ Partial Friend Class frmCardManager
         ' maximum. With a maximum of 25 the labels are 0, 5, 10, 15, 20, 25; below 10 one decimal
         ' is kept, so 8 gives 0, 1.6, 3.2 and so on.
         For i As Integer = 0 To 100 Step 20
-            If objData < 10 Then
-                ResultaatFile = Math.Round((objData * i / 100), 1) 'Verdeling op basis van ten opzichte van het "Verwachtings"getal
+            If Maximum < 10 Then
+                Schaalwaarde = Math.Round((Maximum * i / 100), 1) 'Verdeling op basis van ten opzichte van het "Verwachtings"getal
             Else
-                ResultaatFile = Math.Round((objData * i / 100), 0) 'Verdeling op basis van ten opzichte van het "Verwachtings"getal
+                Schaalwaarde = Math.Round((Maximum * i / 100), 0) 'Verdeling op basis van ten opzichte van het "Verwachtings"getal
             End If
 
             Call Lijn(Me.PictureBox1, StartX, StartY + i, EinddiagramX + Schaal, StartY + i)
-            Call Tekst(Me.PictureBox1, ResultaatFile, 0, i + StartY, 12)
+            Call Tekst(Me.PictureBox1, Schaalwaarde, 0, i + StartY, 12)
         Next
 
         For i As Integer = 0 To 10
-            If objData <> 0 Then
+            If Maximum <> 0 Then
                 ' Scales so the maximum is 100 pixels: a value of 5 with a maximum of 25 gives 20.
                 ' When the maximum is 0 Score is never assigned and stays 0, so no bars are drawn
                 ' and no division by zero occurs.
-                Score = Instellingen.Item(TreeView1.SelectedNode.Text).StudentDiagram(i) * 100 / objData
+                Score = Instellingen.Item(TreeView1.SelectedNode.Text).StudentDiagram(i) * 100 / Maximum
             End If
             If Score <> 0 Then
                 Call Rechthoek(Me.PictureBox1, StartX + Schaal * i, StartY, Schaal, Score, 2)
@@ -208,18 +208,18 @@ Partial Friend Class frmCardManager
         Dim ResultaatLeerling As New List(Of CARD.ResultaatLeerling)
         Dim SubTotaal As Double
 
-        For Each EenNamePairValuePerLeerling As KeyValuePair(Of Byte, CARD.Toets) In objLeerling.Toetsen
+        For Each ToetsPaar As KeyValuePair(Of Byte, CARD.Toets) In objLeerling.Toetsen
 
             ' Nummer is used as an index into clbToetsen, so it must be 0..8 in the order A to I;
             ' any other value throws.
-            If clbToetsen.GetItemCheckState(EenNamePairValuePerLeerling.Value.Nummer) = CheckState.Checked Then
+            If clbToetsen.GetItemCheckState(ToetsPaar.Value.Nummer) = CheckState.Checked Then
                 Dim ResultaatLeerlijn As New CARD.ResultaatLeerling
 
-                ResultaatLeerlijn.Naam = Instellingen.Item(NaamInstelling).ToetsNamen(EenNamePairValuePerLeerling.Value.Nummer)
-                ResultaatLeerlijn.ScoreGecorrigeerd = EenNamePairValuePerLeerling.Value.ScoreGecorrigeerd
+                ResultaatLeerlijn.Naam = Instellingen.Item(NaamInstelling).ToetsNamen(ToetsPaar.Value.Nummer)
+                ResultaatLeerlijn.ScoreGecorrigeerd = ToetsPaar.Value.ScoreGecorrigeerd
                 ResultaatLeerling.Add(ResultaatLeerlijn)
 
-                SubTotaal += EenNamePairValuePerLeerling.Value.ScoreGecorrigeerd
+                SubTotaal += ToetsPaar.Value.ScoreGecorrigeerd
                 AantalToetsen += 1
             End If
         Next
@@ -266,7 +266,7 @@ Partial Friend Class frmCardManager
         Dim NaamInstelling As String
         Dim NaamLeerling As String
         Dim objLeerling As CARD.Leerling
-        Dim PogIndex As Integer
+        Dim AantalPogingen As Integer
 
         Call WisAlles(Me.PictureBox1)
 
@@ -276,24 +276,24 @@ Partial Friend Class frmCardManager
         NaamLeerling = TreeView1.SelectedNode.Parent.Text
         objLeerling = Instellingen.Item(NaamInstelling).Leerlingen(NaamLeerling)
 
-        PogIndex = 0
-        Dim PogNp As KeyValuePair(Of Byte, CARD.Poging)
-        For Each EenNamePairValuePerLeerling As KeyValuePair(Of Byte, CARD.Toets) In objLeerling.Toetsen
-            For Each PogNp In EenNamePairValuePerLeerling.Value.Pogingen
-                Dim dal As New CARD.VoortgangLeerling
-                dal.Begintijd = (PogNp.Value.TijdBegin)
-                dal.Score = (PogNp.Value.Score)
-                dal.ScoreGecorrigeerd = (PogNp.Value.ScoreGecorrigeerd)
-                dal.Toets = Instellingen.Item(NaamInstelling).ToetsNamen(EenNamePairValuePerLeerling.Value.Nummer)
-                dal.Niveau = PogNp.Value.Level
-                ResultaatVoortgang.Add(dal)
-                PogIndex += 1
+        AantalPogingen = 0
+        Dim PogingPaar As KeyValuePair(Of Byte, CARD.Poging)
+        For Each ToetsPaar As KeyValuePair(Of Byte, CARD.Toets) In objLeerling.Toetsen
+            For Each PogingPaar In ToetsPaar.Value.Pogingen
+                Dim VoortgangLijn As New CARD.VoortgangLeerling
+                VoortgangLijn.Begintijd = (PogingPaar.Value.TijdBegin)
+                VoortgangLijn.Score = (PogingPaar.Value.Score)
+                VoortgangLijn.ScoreGecorrigeerd = (PogingPaar.Value.ScoreGecorrigeerd)
+                VoortgangLijn.Toets = Instellingen.Item(NaamInstelling).ToetsNamen(ToetsPaar.Value.Nummer)
+                VoortgangLijn.Niveau = PogingPaar.Value.Level
+                ResultaatVoortgang.Add(VoortgangLijn)
+                AantalPogingen += 1
             Next
         Next
 
         ' A nonzero count converts to True. With no attempts the reports are not switched, so
         ' whatever was shown before stays visible.
-        If PogIndex Then ''Er zijn pogingen gevonden!!!
+        If AantalPogingen Then ''Er zijn pogingen gevonden!!!
 
             ReportViewerKlas.Visible = False
             ReportViewerLeerlingResultaat.Visible = False
@@ -305,14 +305,6 @@ Partial Friend Class frmCardManager
             ReportViewerLeerlingVoortgang.LocalReport.SetParameters(RepParameters)
 
             Me.ReportViewerLeerlingVoortgang.RefreshReport()
-
-            Dim X1 As Integer = 10
-            Dim Y1 As Integer = 110
-            Dim X2 As Integer = 20
-            Dim Y2 As Integer = 120
-            Dim ScalingsFactor As Double
-
-            ScalingsFactor = (Y1 - X1) / PogIndex
 
         End If
     End Sub
@@ -356,11 +348,9 @@ Partial Friend Class frmCardManager
     End Sub
 
     Function KiesWerkDirectory() As Boolean
-        Dim MappenResultaat As System.Windows.Forms.DialogResult
-
         FolderBrowserDialog1.ShowNewFolderButton = False
         FolderBrowserDialog1.Description = "Kies de map van WinCard"
-        MappenResultaat = FolderBrowserDialog1.ShowDialog
+        FolderBrowserDialog1.ShowDialog()
 
         Dim MapVanWincard As String
         MapVanWincard = FolderBrowserDialog1.SelectedPath
@@ -380,27 +370,27 @@ Partial Friend Class frmCardManager
 
     Function StelWerkDirectoryIn() As Boolean
         ''voor uitvoering, 
-        Dim mevrouw As String = System.IO.Path.GetFullPath(".") ''haalt dus de workdirectory op
+        Dim werkDirectory As String = System.IO.Path.GetFullPath(".") ''haalt dus de workdirectory op
         ''App.Path is omgezet naar workdirectory
-        Dim b As Boolean = My.Computer.FileSystem.FileExists(mevrouw & "\WinCARD.exe")
+        Dim wincardGevonden As Boolean = My.Computer.FileSystem.FileExists(werkDirectory & "\WinCARD.exe")
 
         ' Lookup order is the current directory, then the saved setting, then asking the user.
-        If b = False Then ''We hebben geen WinCard gevonden
+        If wincardGevonden = False Then ''We hebben geen WinCard gevonden
             Try ''eerst settings.currentdir
-                mevrouw = My.Settings.CurrentDirectory
-                b = My.Computer.FileSystem.FileExists(mevrouw & "\WinCARD.exe")
+                werkDirectory = My.Settings.CurrentDirectory
+                wincardGevonden = My.Computer.FileSystem.FileExists(werkDirectory & "\WinCARD.exe")
                 ' Setting the current directory throws when the saved path is empty or missing;
-                ' the catch leaves b False so the dialog is shown.
-                My.Computer.FileSystem.CurrentDirectory = mevrouw
+                ' the catch leaves wincardGevonden False so the dialog is shown.
+                My.Computer.FileSystem.CurrentDirectory = werkDirectory
             Catch ex As Exception
 
             End Try
         End If
 
-        Me.Text = "CARDResults [" & mevrouw & "]"
+        Me.Text = "CARDResults [" & werkDirectory & "]"
         ' OrElse short-circuits, so the folder dialog only appears when neither location holds
         ' WinCARD.exe.
-        Return b OrElse KiesWerkDirectory()
+        Return wincardGevonden OrElse KiesWerkDirectory()
 
     End Function
 
@@ -600,13 +590,13 @@ Partial Friend Class frmCardManager
         ' Check for node data.
         If e.Data.GetDataPresent("System.Windows.Forms.TreeNode", False) Then
             Dim DestinationNode As TreeNode
-            Dim NewNode As TreeNode
+            Dim DraggedNode As TreeNode
 
             ' Get the drop location.
             Dim Destination As TreeView = CType(sender, TreeView)
             Dim loc As Point = Destination.PointToClient(New Point(e.X, e.Y))
             ' Get the destination node.
-            DestinationNode = CType(sender, TreeView).GetNodeAt(loc)
+            DestinationNode = Destination.GetNodeAt(loc)
             ' A drop below the last node hits no node and moves nothing.
             If DestinationNode Is Nothing Then Exit Sub
 
@@ -617,18 +607,18 @@ Partial Friend Class frmCardManager
             Loop
 
             ' Get the dragged node.
-            NewNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
+            DraggedNode = CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
             ' If there is a dragged node and it is not   
             ' the same as the destination node...
-            If Not DestinationNode Is NewNode Then
+            If Not DestinationNode Is DraggedNode Then
                 ' Add a copy of the dragged node at the drop 
                 ' location and expand it.
-                If LeerlingVerplaatsen(NewNode.Parent.Text, DestinationNode.Text, NewNode.Text) Then
+                If LeerlingVerplaatsen(DraggedNode.Parent.Text, DestinationNode.Text, DraggedNode.Text) Then
                     ' A TreeNode can sit in only one place in a tree, so a clone is added and the
                     ' original removed afterwards, taking its child nodes along.
-                    DestinationNode.Nodes.Add(NewNode.Clone())
+                    DestinationNode.Nodes.Add(DraggedNode.Clone())
                     DestinationNode.Expand()
-                    NewNode.Remove()
+                    DraggedNode.Remove()
                 End If
             End If
         End If
