@@ -181,8 +181,8 @@ Partial Public Class frmInstellingenWijzigen
                 If FileIO.FileSystem.FileExists(Bestandsnaam) Then 'Backup
 
                     Dim BackupFileNaam As String
-                    Dim functie As String
-                    functie = Path.GetDirectoryName(Bestandsnaam)
+                    Dim BackupMap As String
+                    BackupMap = Path.GetDirectoryName(Bestandsnaam)
                     ' The backup keeps the name but replaces the extension. If that name is taken,
                     ' a counter is added: "WinCARD-1.txt" gives "WinCARD-1.bak", then
                     ' "WinCARD-1.bak(1)", "WinCARD-1.bak(2)".
@@ -190,11 +190,11 @@ Partial Public Class frmInstellingenWijzigen
                     Dim BackupFileNaamOrigineel As String
                     BackupFileNaamOrigineel = BackupFileNaam
                     Dim Teller As Integer = 1
-                    While (FileIO.FileSystem.FileExists(functie + "\" + BackupFileNaam))
+                    While (FileIO.FileSystem.FileExists(BackupMap + "\" + BackupFileNaam))
                         BackupFileNaam = BackupFileNaamOrigineel & "(" & Teller & ")"
                         Teller += 1
                     End While
-                    BackupFileNaam = functie + "\" + BackupFileNaam
+                    BackupFileNaam = BackupMap + "\" + BackupFileNaam
                     ' Overwrite is True, so copying onto an existing backup name does not throw.
                     FileIO.FileSystem.CopyFile(Bestandsnaam, BackupFileNaam, True)
                 End If
@@ -208,13 +208,12 @@ Partial Public Class frmInstellingenWijzigen
                             ' order. Keys found only in the translation are not written, and keys
                             ' missing from it are skipped. Each entry becomes a "$   [key]" line
                             ' and a text line, the layout TekstFileInlezen reads back.
-                            For Each KeraV As KeyValuePair(Of String, String) In TekstenTekstFileOrgineel
-                                If TekstenTekstFileGewijzigd.Keys.Contains(KeraV.Key) Then
-                                    Dim Tekst As String = TekstenTekstFileGewijzigd.Item(KeraV.Key)
-                                    Dim SleutelTekst As String = "$   [" + KeraV.Key.ToString + "]"
-                                    Dim InfoTekst As String = Tekst
+                            For Each SleutelPaar As KeyValuePair(Of String, String) In TekstenTekstFileOrgineel
+                                If TekstenTekstFileGewijzigd.Keys.Contains(SleutelPaar.Key) Then
+                                    Dim Tekst As String = TekstenTekstFileGewijzigd.Item(SleutelPaar.Key)
+                                    Dim SleutelTekst As String = "$   [" + SleutelPaar.Key + "]"
                                     writer.WriteLine(SleutelTekst)
-                                    writer.WriteLine(InfoTekst)
+                                    writer.WriteLine(Tekst)
                                 End If
                             Next
                         End With
@@ -289,12 +288,12 @@ Partial Public Class frmInstellingenWijzigen
 
         Dim InfoArray As String()
         Dim Sleutel As String
-        Dim TeKleurenTekst As String
+        Dim Tekst As String
         Dim Leesregel As String
         Dim TekstenTekstDictionary As New Dictionary(Of String, String)
 
         Sleutel = ""
-        TeKleurenTekst = ""
+        Tekst = ""
 
 
         Using reader As StreamReader = New StreamReader(Bestand)
@@ -306,7 +305,7 @@ Partial Public Class frmInstellingenWijzigen
                 ' Each blank line adds a CRLF to the current text, so blank lines inside a text
                 ' survive a read and save.
                 While (Leesregel = "") And Not reader.EndOfStream
-                    TeKleurenTekst = TeKleurenTekst + vbCrLf
+                    Tekst = Tekst + vbCrLf
                     Leesregel = reader.ReadLine
                 End While
 
@@ -317,13 +316,13 @@ Partial Public Class frmInstellingenWijzigen
 
                         InfoArray = Leesregel.Split("["c, "]"c)
                         If Not Sleutel = "" Then
-                            TekstenTekstDictionary.Add(Sleutel, TeKleurenTekst)
-                            TeKleurenTekst = ""
+                            TekstenTekstDictionary.Add(Sleutel, Tekst)
+                            Tekst = ""
                         End If
                         Sleutel = InfoArray(1)
                     Else
-                        If Not TeKleurenTekst = "" Then TeKleurenTekst = TeKleurenTekst + vbCrLf
-                        TeKleurenTekst = TeKleurenTekst + Leesregel
+                        If Not Tekst = "" Then Tekst = Tekst + vbCrLf
+                        Tekst = Tekst + Leesregel
                     End If
 
                 End If
@@ -331,7 +330,7 @@ Partial Public Class frmInstellingenWijzigen
             End While
 
             ' Stores the last key, which the loop only collects and never adds.
-            TekstenTekstDictionary.Add(Sleutel, TeKleurenTekst)
+            TekstenTekstDictionary.Add(Sleutel, Tekst)
 
         End Using
 
@@ -342,7 +341,7 @@ Partial Public Class frmInstellingenWijzigen
     Private Sub cmdTekstbestandSynchroniceren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTekstbestandSynchroniceren.Click
 
         Dim Sleutel As Object
-        Dim Van As Object
+        Dim SleutelGewijzigd As Object
 
         If Not BestandsNaamTekstFileGewijzigd = "" Then
 
@@ -356,9 +355,9 @@ Partial Public Class frmInstellingenWijzigen
 
             ' Loops over the list box items rather than the dictionary, so keys can be removed
             ' from the dictionary during the loop.
-            For Each Van In ListBoxSleutelsTekstFileGewijzigd.Items
-                If Not TekstenTekstFileOrgineel.ContainsKey(Van) Then
-                    TekstenTekstFileGewijzigd.Remove(Van)
+            For Each SleutelGewijzigd In ListBoxSleutelsTekstFileGewijzigd.Items
+                If Not TekstenTekstFileOrgineel.ContainsKey(SleutelGewijzigd) Then
+                    TekstenTekstFileGewijzigd.Remove(SleutelGewijzigd)
                 End If
             Next
 
@@ -562,8 +561,6 @@ Partial Public Class frmInstellingenWijzigen
 
     Private Sub cboGuidanceFile_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboGuidanceFile.SelectedIndexChanged
         Dim FNaam As String = cboGuidanceFile.Text
-        Dim PathSturingFile As String
-        PathSturingFile = System.IO.Path.GetFullPath("SturingFileNaam")
         TextBoxSturing.Text = AlgemeneFileInlezen(FNaam)
     End Sub
 

@@ -10,52 +10,52 @@ Public Class frmTekstenWijzigen1
     Public TekstTeVertalenFile As Dictionary(Of String, String)
 
     Public Function InlezenFile(ByVal Bestand As String) As Dictionary(Of String, String)
-        Dim TempDictonary As New Dictionary(Of String, String)
-        Dim MVar As String = ""
-        Dim NVar As String
-        Dim str() As String
-        Dim TekstEen As String = ""
+        Dim TekstenTekstDictionary As New Dictionary(Of String, String)
+        Dim Sleutel As String = ""
+        Dim Leesregel As String
+        Dim InfoArray() As String
+        Dim Tekst As String = ""
 
         Using reader As StreamReader = New StreamReader(Bestand)
 
             Do
-                NVar = reader.ReadLine
+                Leesregel = reader.ReadLine
                 ' Each blank line adds a newline, so blank lines inside a text are kept. Blank
                 ' lines just before a header stay on the end of the previous key's text.
-                While NVar = "" And Not reader.EndOfStream
-                    TekstEen &= ControlChars.NewLine
-                    NVar = reader.ReadLine()
+                While Leesregel = "" And Not reader.EndOfStream
+                    Tekst &= ControlChars.NewLine
+                    Leesregel = reader.ReadLine()
                 End While
 
                 ' Blank lines were taken above, so only a blank last line is skipped here.
-                If NVar <> "" Then
+                If Leesregel <> "" Then
 
 
-                    If Not NVar.First = "$" Then
-                        If TekstEen <> "" Then
-                            TekstEen &= ControlChars.NewLine
+                    If Not Leesregel.First = "$" Then
+                        If Tekst <> "" Then
+                            Tekst &= ControlChars.NewLine
                         End If
-                        TekstEen &= NVar
+                        Tekst &= Leesregel
                     Else
                         ' A header looks like "$   [key]". Splitting on both brackets leaves the
-                        ' key in str(1).
-                        str = NVar.Split("["c, "]"c)
-                        ' TekstEen is only reset after an Add, so text before the first header is
+                        ' key in InfoArray(1).
+                        InfoArray = Leesregel.Split("["c, "]"c)
+                        ' Tekst is only reset after an Add, so text before the first header is
                         ' carried into the first key's text. A duplicate key makes Add throw.
-                        If MVar <> "" Then
-                            TempDictonary.Add(MVar, TekstEen)
-                            TekstEen = ""
+                        If Sleutel <> "" Then
+                            TekstenTekstDictionary.Add(Sleutel, Tekst)
+                            Tekst = ""
                         End If
-                        MVar = str(1)
+                        Sleutel = InfoArray(1)
                     End If
                 End If
             Loop Until reader.EndOfStream
 
             ' The loop only collects the last key's text and never adds it.
-            TempDictonary.Add(MVar, TekstEen)
+            TekstenTekstDictionary.Add(Sleutel, Tekst)
 
         End Using
-        Return TempDictonary
+        Return TekstenTekstDictionary
     End Function
 
     Private Sub frmTekstenWijzigen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -66,8 +66,8 @@ Public Class frmTekstenWijzigen1
 
         TekstOrigineleFile = InlezenFile(OrgineleFile)
 
-        For Each ItemVar As KeyValuePair(Of String, String) In TekstOrigineleFile
-            ListBox1.Items.Add(ItemVar.Key)
+        For Each sleutel As KeyValuePair(Of String, String) In TekstOrigineleFile
+            ListBox1.Items.Add(sleutel.Key)
         Next
 
         lblAantalOrigineel.Text = TekstOrigineleFile.Count
@@ -101,8 +101,8 @@ Public Class frmTekstenWijzigen1
 
         ListBox2.Items.Clear()
 
-        For Each ItemVar As KeyValuePair(Of String, String) In TekstTeVertalenFile
-            ListBox2.Items.Add(ItemVar.Key)
+        For Each sleutel As KeyValuePair(Of String, String) In TekstTeVertalenFile
+            ListBox2.Items.Add(sleutel.Key)
         Next
 
         lblAantalOrigineel.Text = TekstOrigineleFile.Count
@@ -111,27 +111,27 @@ Public Class frmTekstenWijzigen1
 
 
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim TekstKeuzeVar = ListBox1.SelectedItem
+        Dim KeySelect = ListBox1.SelectedItem
 
-        TextBox1.Text = TekstOrigineleFile(TekstKeuzeVar)
+        TextBox1.Text = TekstOrigineleFile(KeySelect)
 
-        If TekstTeVertalenFile.ContainsKey(TekstKeuzeVar) Then
+        If TekstTeVertalenFile.ContainsKey(KeySelect) Then
             ' This fires ListBox2's handler, which selects the same item back; the index is
             ' unchanged, so the events stop there.
-            ListBox2.SelectedItem = TekstKeuzeVar
+            ListBox2.SelectedItem = KeySelect
 
         End If
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox2.SelectedIndexChanged
-        Dim TekstKeuzeVar = ListBox2.SelectedItem
+        Dim KeySelect = ListBox2.SelectedItem
         ' Clearing the list leaves no key selected.
-        If TekstKeuzeVar Is Nothing Then Exit Sub
+        If KeySelect Is Nothing Then Exit Sub
 
-        TextBox2.Text = TekstTeVertalenFile(TekstKeuzeVar)
+        TextBox2.Text = TekstTeVertalenFile(KeySelect)
 
-        If TekstOrigineleFile.ContainsKey(TekstKeuzeVar) Then
-            ListBox1.SelectedItem = TekstKeuzeVar
+        If TekstOrigineleFile.ContainsKey(KeySelect) Then
+            ListBox1.SelectedItem = KeySelect
         End If
     End Sub
 
@@ -174,20 +174,17 @@ Public Class frmTekstenWijzigen1
 
             Using writer As StreamWriter = New StreamWriter(FileName)
 
-                Dim VertaaldeTekst As Dictionary(Of String, String)
-                VertaaldeTekst = TekstTeVertalenFile
-
                 ' The output follows the original file's key order. Keys found only in the
                 ' translation are dropped, and keys missing from it are skipped until Aanvullen
                 ' adds them.
-                For Each dictentry As KeyValuePair(Of String, String) In TekstOrigineleFile
-                    Dim sleutel, teken As String
-                    If Not VertaaldeTekst.ContainsKey(dictentry.Key) Then Continue For
+                For Each SleutelPaar As KeyValuePair(Of String, String) In TekstOrigineleFile
+                    Dim sleutel, Tekst As String
+                    If Not TekstTeVertalenFile.ContainsKey(SleutelPaar.Key) Then Continue For
 
-                    sleutel = "$   [" & dictentry.Key.ToString & "]"
-                    teken = VertaaldeTekst(dictentry.Key)
+                    sleutel = "$   [" & SleutelPaar.Key & "]"
+                    Tekst = TekstTeVertalenFile(SleutelPaar.Key)
                     writer.WriteLine(sleutel)
-                    writer.WriteLine(teken)
+                    writer.WriteLine(Tekst)
                 Next
             End Using
         End If
@@ -201,10 +198,10 @@ Public Class frmTekstenWijzigen1
 
     Private Sub cmdAanvullen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAanvullen.Click
         ' New keys start with the original text as their translation.
-        For Each itemvar In ListBox1.Items
+        For Each sleutel In ListBox1.Items
 
-            If Not TekstTeVertalenFile.ContainsKey(itemvar) Then
-                TekstTeVertalenFile.Add(itemvar, TekstOrigineleFile(itemvar))
+            If Not TekstTeVertalenFile.ContainsKey(sleutel) Then
+                TekstTeVertalenFile.Add(sleutel, TekstOrigineleFile(sleutel))
             End If
         Next
         ververs()
@@ -214,9 +211,9 @@ Public Class frmTekstenWijzigen1
 
         ' This enumerates the list box items, not the dictionary, so removing entries does not
         ' break the loop.
-        For Each ItemVar In ListBox2.Items
-            If Not TekstOrigineleFile.ContainsKey(ItemVar) Then
-                TekstTeVertalenFile.Remove(ItemVar)
+        For Each sleutel In ListBox2.Items
+            If Not TekstOrigineleFile.ContainsKey(sleutel) Then
+                TekstTeVertalenFile.Remove(sleutel)
             End If
         Next
         ververs()
