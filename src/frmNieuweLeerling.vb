@@ -39,7 +39,6 @@ Partial Public Class frmNieuweLeerling
         Next
 
         ' - leerlingnaam + '.Results' bestaat niet: bestand aanmaken
-        Dim Invalid_Filename_Chars = System.IO.Path.GetInvalidFileNameChars()
         For Each Naam As String In NieuweLeerlingen
             If Naam <> "" Then
                 Dim fileStudent As String = IO.Path.GetFullPath(IO.Path.Combine(ResultatenDirectory, Naam + ".Results"))
@@ -60,7 +59,7 @@ Partial Public Class frmNieuweLeerling
                                 Dim fn_checksum As Integer = frmLeerlingInstellingenWijzigen.generate_file_name_checksum(Naam + ".Results")
                                 Dim passwordNumber1 As Integer = frmLeerlingInstellingenWijzigen.generate_password_check_number(Naam_password, 1)
                                 Dim passwordNumber2 As Integer = frmLeerlingInstellingenWijzigen.generate_password_check_number(Naam_password, 2)
-                                Dim sPassword As Short = frmLeerlingInstellingenWijzigen.generate_password_check_on_remainder(Naam_password)
+                                Dim passwordRemainder As Short = frmLeerlingInstellingenWijzigen.generate_password_check_on_remainder(Naam_password)
 
                                 ' Layout from offset 30: Integer checksum at 30–33, two Integer
                                 ' check numbers at 34–41, Short at 42–43. Byte 44 stays zero.
@@ -68,17 +67,17 @@ Partial Public Class frmNieuweLeerling
                                 WriteFile.Write(fn_checksum)
                                 WriteFile.Write(passwordNumber1)
                                 WriteFile.Write(passwordNumber2)
-                                WriteFile.Write(sPassword)
+                                WriteFile.Write(passwordRemainder)
 
                                 ' The student is registered before the remaining fields are
                                 ' written, so a later failure still leaves them in the class and
                                 ' in NieuweLeerlingNamen.
-                                Dim SP As New CARD.Leerling(Naam, fileStudent)
-                                SP.file_name_checksum = fn_checksum
-                                SP.password_checksum1 = passwordNumber1
-                                SP.password_checksum2 = passwordNumber2
-                                SP.password_checksum_remainder = sPassword
-                                instelling.Leerlingen.Add(Naam, SP)
+                                Dim NieuweLeerling As New CARD.Leerling(Naam, fileStudent)
+                                NieuweLeerling.file_name_checksum = fn_checksum
+                                NieuweLeerling.password_checksum1 = passwordNumber1
+                                NieuweLeerling.password_checksum2 = passwordNumber2
+                                NieuweLeerling.password_checksum_remainder = passwordRemainder
+                                instelling.Leerlingen.Add(Naam, NieuweLeerling)
                                 NieuweLeerlingNamen.Add(Naam)
 
 
@@ -89,7 +88,7 @@ Partial Public Class frmNieuweLeerling
                                 WriteFile.Write(ui16)
                                 Dim ui32 As UInt32 = 0
                                 WriteFile.Write(ui32)
-                                SP.GuidanceStartFromStart = 1
+                                NieuweLeerling.GuidanceStartFromStart = 1
 
                                 'optioneel (elk 1 byte):
                                 '- GuidanceIsOnInitially
@@ -105,31 +104,27 @@ Partial Public Class frmNieuweLeerling
                                 ' makes First throw; the inner catch reports it, and the file keeps
                                 ' the bytes already written.
                                 If UCase(instelling.GuidanceIsOnInitially.First) = "Y" Then
-                                    Dim stest As Boolean = (UCase(instelling.GuidanceIsOnInitially.First) = "Y")
-                                    WriteFile.Write(stest)
-                                    SP.GuidanceIsOnInitially = 1
+                                    WriteFile.Write(True)
+                                    NieuweLeerling.GuidanceIsOnInitially = 1
                                 End If
                                 'guidanceCanBeSwitchedOnOrOff
                                 WriteFile.BaseStream.Seek(52, SeekOrigin.Begin)
                                 If UCase(instelling.GuidanceCanBeSwitchedOnOrOff.First) = "Y" Then
-                                    Dim stest As Boolean = (UCase(instelling.GuidanceCanBeSwitchedOnOrOff.First) = "Y")
-                                    WriteFile.Write(stest)
-                                    SP.GuidanceCanBeSwitchedOnOrOff = 1
+                                    WriteFile.Write(True)
+                                    NieuweLeerling.GuidanceCanBeSwitchedOnOrOff = 1
                                 End If
                                 'Guidance can be restarted
                                 WriteFile.BaseStream.Seek(53, SeekOrigin.Begin)
                                 If UCase(instelling.GuidanceCanBeRestarted.First) = "Y" Then
-                                    Dim stest As Boolean = (UCase(instelling.GuidanceCanBeRestarted.First) = "Y")
-                                    WriteFile.Write(stest)
-                                    SP.GuidanceCanBeRestarted = 1
+                                    WriteFile.Write(True)
+                                    NieuweLeerling.GuidanceCanBeRestarted = 1
                                 End If
 
                                 'TestResultsAreStored
                                 WriteFile.BaseStream.Seek(54, SeekOrigin.Begin)
                                 If UCase(instelling.TestResultsAreStored.First) = "Y" Then
-                                    Dim stest As Boolean = (UCase(instelling.TestResultsAreStored.First) = "Y")
-                                    WriteFile.Write(stest)
-                                    SP.TestResultsAreStored = 1
+                                    WriteFile.Write(True)
+                                    NieuweLeerling.TestResultsAreStored = 1
                                 End If
                                 WriteFile.BaseStream.Seek(73, SeekOrigin.Begin)
                                 ' These are the last two bytes of the 75-byte file, offsets 73–74.
