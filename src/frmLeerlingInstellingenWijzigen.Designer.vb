@@ -31,7 +31,7 @@ Partial Class frmLeerlingInstellingenWijzigen
         Me.chkGuidanceIsOn = New System.Windows.Forms.CheckBox
         Me.TabPageResultaat = New System.Windows.Forms.TabPage
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
-        Me.chkTestResultsAreSstored = New System.Windows.Forms.CheckBox
+        Me.chkTestResultsAreStored = New System.Windows.Forms.CheckBox
         Me.cmdVerwijderTestResultaten = New System.Windows.Forms.Button
         Me.TabPageNaamWachtwoord = New System.Windows.Forms.TabPage
         Me.txtWachtwoord2 = New System.Windows.Forms.TextBox
@@ -141,7 +141,7 @@ Partial Class frmLeerlingInstellingenWijzigen
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.chkTestResultsAreSstored)
+        Me.GroupBox2.Controls.Add(Me.chkTestResultsAreStored)
         Me.GroupBox2.Location = New System.Drawing.Point(8, 16)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(327, 86)
@@ -149,15 +149,15 @@ Partial Class frmLeerlingInstellingenWijzigen
         Me.GroupBox2.TabStop = False
         Me.GroupBox2.Text = "Resultaten"
         '
-        'chkTestResultsAreSstored
+        'chkTestResultsAreStored
         '
-        Me.chkTestResultsAreSstored.AutoSize = True
-        Me.chkTestResultsAreSstored.Location = New System.Drawing.Point(6, 19)
-        Me.chkTestResultsAreSstored.Name = "chkTestResultsAreSstored"
-        Me.chkTestResultsAreSstored.Size = New System.Drawing.Size(233, 17)
-        Me.chkTestResultsAreSstored.TabIndex = 3
-        Me.chkTestResultsAreSstored.Text = "Resultaten van de toetsen worden bewaard"
-        Me.chkTestResultsAreSstored.UseVisualStyleBackColor = True
+        Me.chkTestResultsAreStored.AutoSize = True
+        Me.chkTestResultsAreStored.Location = New System.Drawing.Point(6, 19)
+        Me.chkTestResultsAreStored.Name = "chkTestResultsAreStored"
+        Me.chkTestResultsAreStored.Size = New System.Drawing.Size(233, 17)
+        Me.chkTestResultsAreStored.TabIndex = 3
+        Me.chkTestResultsAreStored.Text = "Resultaten van de toetsen worden bewaard"
+        Me.chkTestResultsAreStored.UseVisualStyleBackColor = True
         '
         'cmdVerwijderTestResultaten
         '
@@ -300,7 +300,7 @@ Partial Class frmLeerlingInstellingenWijzigen
     Friend WithEvents chkGuidanceStartsFromStart As System.Windows.Forms.CheckBox
     Friend WithEvents chkGuidanceCanBeRestarted As System.Windows.Forms.CheckBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents chkTestResultsAreSstored As System.Windows.Forms.CheckBox
+    Friend WithEvents chkTestResultsAreStored As System.Windows.Forms.CheckBox
     Friend WithEvents cmdVerwijderTestResultaten As System.Windows.Forms.Button
     Friend WithEvents TabPageNaamWachtwoord As System.Windows.Forms.TabPage
     Friend WithEvents cmdVeranderWachtwoord As System.Windows.Forms.Button

@@ -22,7 +22,7 @@ Public Class frmLeerlingInstellingenWijzigen
         Me.Text = "Instellingen van " & LeerlingNaam & "in" & IniFileNaam
         chkGuidanceIsOn.CheckState = Leerling.GuidanceIsOnInitially
         chkGuidanceCanBeSwitchedOnOrOff.CheckState = Leerling.GuidanceCanBeSwitchedOnOrOff
-        chkTestResultsAreSstored.CheckState = Leerling.TestResultsAreStored
+        chkTestResultsAreStored.CheckState = Leerling.TestResultsAreStored
         chkGuidanceCanBeRestarted.CheckState = Leerling.GuidanceCanBeRestarted
         chkGuidanceStartsFromStart.CheckState = Leerling.GuidanceStartFromStart
         txtNaamLeerling.Text = LeerlingNaam
@@ -50,7 +50,7 @@ Public Class frmLeerlingInstellingenWijzigen
                 BinaryWriterLeerling.Write(Leerling.GuidanceCanBeSwitchedOnOrOff)
                 Leerling.GuidanceCanBeRestarted = chkGuidanceCanBeRestarted.CheckState
                 BinaryWriterLeerling.Write(Leerling.GuidanceCanBeRestarted)
-                Leerling.TestResultsAreStored = chkTestResultsAreSstored.CheckState
+                Leerling.TestResultsAreStored = chkTestResultsAreStored.CheckState
                 BinaryWriterLeerling.Write(Leerling.TestResultsAreStored)
             Catch ex As Exception
                 MsgBox(ex.Message)

@@ -24,7 +24,7 @@ Public Class LeerlingInstellingenTests
         Instellen(Sub(dialoog)
                       Assert.True(dialoog.chkGuidanceIsOn.Checked)
                       Assert.False(dialoog.chkGuidanceCanBeSwitchedOnOrOff.Checked)
-                      Assert.True(dialoog.chkTestResultsAreSstored.Checked)
+                      Assert.True(dialoog.chkTestResultsAreStored.Checked)
                       Assert.False(dialoog.chkGuidanceStartsFromStart.Checked)
                       dialoog.chkGuidanceIsOn.Checked = False
                       dialoog.chkGuidanceCanBeSwitchedOnOrOff.Checked = True
