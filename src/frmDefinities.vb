@@ -3,14 +3,11 @@ Public Class frmDefinities
     Private Sub ListBoxOnderwerp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBoxOnderwerp.SelectedIndexChanged
         ' zie ook de Resources-editor.
 
-        Dim strIniFileMetCommentaar As String
-        ' lees mbv "My" namespace de tekst uit het resources bestand.
-
-        strIniFileMetCommentaar = My.Resources.IniFileMetCommentaar.ToString()
         ' Must equal the "Ini-File" item text in the designer exactly; any other selection leaves
         ' the pane's previous text showing.
         If ListBoxOnderwerp.Text = "Ini-File" Then
-            TextBoxTekst.Text = strIniFileMetCommentaar
+            ' lees mbv "My" namespace de tekst uit het resources bestand.
+            TextBoxTekst.Text = My.Resources.IniFileMetCommentaar
         End If
 
 

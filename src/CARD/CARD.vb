@@ -33,7 +33,6 @@ Namespace CARD
                 ' count for scaling the chart.
                 Dim aantallen(11) As Long
                 Dim maximum As Long
-                Dim resultaat As Array
                 Dim index As Integer
 
                 'Tel per afgeronde score het aantal leerlingen.
@@ -51,8 +50,7 @@ Namespace CARD
                 ' Slot 11 is still 0 when Max runs, so the maximum is taken over slots 0 to 10
                 ' only.
                 aantallen(11) = maximum
-                resultaat = aantallen
-                Return resultaat
+                Return aantallen
             End Get
         End Property
 
