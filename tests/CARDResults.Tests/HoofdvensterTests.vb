@@ -1,12 +1,12 @@
 Imports System.Drawing
 Imports CARDResults
 
-''' <summary>Jobs J1 to J12: the main window, frmCardManager.</summary>
+''' <summary>The main window, frmCardManager.</summary>
 Public Class HoofdvensterTests
     Inherits WinCARDTest
 
     <Fact>
-    Public Sub J1_StartFillsTheTreeFromTheClassesAndTemplates()
+    Public Sub StartFillsTheTreeFromTheClassesAndTemplates()
         Dim venster = Hoofdvenster()
         Assert.Equal("CARDResults [" & Map & "]", venster.Text)
         Assert.Equal({"Klas A", "Klas B", "Wincard"}, venster.TreeView1.Nodes.Cast(Of TreeNode).Select(Function(k) k.Text))
@@ -24,7 +24,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J1_StartFallsBackOnTheRememberedFolder()
+    Public Sub StartFallsBackOnTheRememberedFolder()
         Environment.CurrentDirectory = Path.Combine(Map, "ini")
         CARDResults.My.MySettings.Default.CurrentDirectory = Map
         Hoofdvenster()
@@ -33,7 +33,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J2_OpenTakesTheChosenFolderAndRemembersIt()
+    Public Sub OpenTakesTheChosenFolderAndRemembersIt()
         Environment.CurrentDirectory = Path.Combine(Map, "ini")
         CARDResults.My.MySettings.Default.CurrentDirectory = ""
         Dim venster As frmCardManager = CARDResults.My.MyProject.Forms.frmCardManager
@@ -53,7 +53,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J3_VerversenReadsTheFilesAgain()
+    Public Sub VerversenReadsTheFilesAgain()
         Dim venster = Hoofdvenster()
         Resultaten(Path.Combine("res", "Klas B", "KeesKoster.Results"), "KeesKoster", {2, 1, 10, 10})
         venster.cmdVervers.PerformClick()
@@ -61,7 +61,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J4_ClassViewShowsTheChartAndTheClassReport()
+    Public Sub ClassViewShowsTheChartAndTheClassReport()
         Dim venster = Hoofdvenster()
         Kies("Klas A")
         Dim tekst As String = Rapport("ReportViewerKlas")
@@ -78,7 +78,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J5_StudentViewShowsTheTestsAndTheFinalGrade()
+    Public Sub StudentViewShowsTheTestsAndTheFinalGrade()
         Hoofdvenster()
         Kies("Klas A", "JanJansen")
         Dim tekst As String = Rapport("ReportViewerLeerlingResultaat")
@@ -90,7 +90,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J6_ProgressViewShowsEveryAttempt()
+    Public Sub ProgressViewShowsEveryAttempt()
         Hoofdvenster()
         Kies("Klas A", "JanJansen", "Toets B")
         Dim regels = Rapport("ReportViewerLeerlingVoortgang").Split({Environment.NewLine}, StringSplitOptions.None)
@@ -102,7 +102,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J7_EachOptionComputesTheShownViewAgain()
+    Public Sub EachOptionComputesTheShownViewAgain()
         Dim venster = Hoofdvenster()
         Kies("Klas A", "JanJansen")
         Dim eindcijfer = Function() Rapport("ReportViewerLeerlingResultaat").Split({Environment.NewLine}, StringSplitOptions.None)(1)
@@ -121,7 +121,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J8_NieuweKlasCopiesTheTemplateAndAddsTheClass()
+    Public Sub NieuweKlasCopiesTheTemplateAndAddsTheClass()
         Dim venster = Hoofdvenster()
         Bedien(Of frmNieuwe_Instelling)(Sub() venster.cmdNieuweKlas.PerformClick(),
                                         Sub(dialoog)
@@ -137,7 +137,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J8_AnExistingNameKeepsTheDialogOpen()
+    Public Sub AnExistingNameKeepsTheDialogOpen()
         Dim venster = Hoofdvenster()
         Dim ini As String = Path.Combine(Map, "ini", "Klas A.ini")
         Dim voor As String = File.ReadAllText(ini)
@@ -160,7 +160,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J9_NieuweLeerlingCreatesAResultsFilePerLine()
+    Public Sub NieuweLeerlingCreatesAResultsFilePerLine()
         Dim venster = Hoofdvenster()
         Kies("Klas B")
         NieuweLeerlingen("KarelDoorman" & vbCrLf & "LiesbethList", "geheim")
@@ -182,7 +182,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J9_ShortNamesAndPasswordsAreRefused()
+    Public Sub ShortNamesAndPasswordsAreRefused()
         Kies("Klas B")
         For Each invoer As String() In {New String() {"Kort", "geheim"}, New String() {"LangeNaam", "1234"}}
             Assert.Equal(1, NieuweLeerlingen(invoer(0), invoer(1)))
@@ -191,7 +191,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J10_VerwijderenDeletesAStudentAndAClassWithItsResults()
+    Public Sub VerwijderenDeletesAStudentAndAClassWithItsResults()
         Dim venster = Hoofdvenster()
         Kies("Klas A", "PietPuk")
         Assert.Equal(1, Bedien(Of Form)(Sub() venster.cmdVerwijderen.PerformClick()))
@@ -207,7 +207,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J10_EmptyOrSharedResultsFoldersAndTemplates()
+    Public Sub EmptyOrSharedResultsFoldersAndTemplates()
         Instellingen(Path.Combine("ini", "Klas C.ini"), "res\Klas A", "I", "E3")
         Dim venster = Hoofdvenster()
         Kies("Klas B")
@@ -226,7 +226,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J11_DraggingAStudentOntoAnotherClassMovesItsFile()
+    Public Sub DraggingAStudentOntoAnotherClassMovesItsFile()
         Dim venster = Hoofdvenster()
         Dim doel = Knoop("Klas B")
         Dim punt = venster.TreeView1.PointToScreen(New Point(doel.Bounds.X + 2, doel.Bounds.Y + 2))
@@ -242,7 +242,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J11_ADropOnEmptySpaceOrOnAClassWithTheSameNameMovesNothing()
+    Public Sub ADropOnEmptySpaceOrOnAClassWithTheSameNameMovesNothing()
         Resultaten(Path.Combine("res", "Klas B", "JanJansen.Results"), "JanJansen")
         Dim venster = Hoofdvenster()
         Dim slepen = Function(punt As Point)
@@ -258,7 +258,7 @@ Public Class HoofdvensterTests
     End Sub
 
     <Fact>
-    Public Sub J12_TheRightClickMenuActsOnTheSelectedNode()
+    Public Sub TheRightClickMenuActsOnTheSelectedNode()
         Dim venster = Hoofdvenster()
         Kies("Klas A")
         Dim geopend As Form = Nothing

@@ -1,6 +1,6 @@
 Imports CARDResults
 
-''' <summary>Jobs J13 to J19: the class settings, frmInstellingenWijzigen, opened with Instellen.</summary>
+''' <summary>The class settings, frmInstellingenWijzigen, opened with Instellen.</summary>
 Public Class KlasInstellingenTests
     Inherits WinCARDTest
 
@@ -18,7 +18,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J13_GeneralTabShowsAndSavesTheSettings()
+    Public Sub GeneralTabShowsAndSavesTheSettings()
         Instellen("Klas A",
                   Sub(dialoog)
                       Assert.True(dialoog.optInitialNonTechnicalViewSettingsPerspectief.Checked)
@@ -53,7 +53,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J13_ATemplateIsReadOnly()
+    Public Sub ATemplateIsReadOnly()
         Instellen("Wincard",
                   Sub(dialoog)
                       Assert.Contains("Read only", dialoog.Text)
@@ -64,7 +64,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J14_ResetTakesTheDefaultsOfTheTemplate()
+    Public Sub ResetTakesTheDefaultsOfTheTemplate()
         Instellen("Klas A",
                   Sub(dialoog)
                       dialoog.cmdReset.PerformClick()
@@ -81,7 +81,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J15_TestSavesAndStartsWinCARD()
+    Public Sub TestSavesAndStartsWinCARD()
         Instellen("Klas A",
                   Sub(dialoog)
                       dialoog.chkKeepMainWindowMaximized.Checked = True
@@ -92,7 +92,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J16_TekstenTranslationIsMadeSynchronisedEditedAndSavedWithBackup()
+    Public Sub TekstenTranslationIsMadeSynchronisedEditedAndSavedWithBackup()
         File.WriteAllText(Path.Combine(Map, "WinCARD-2.txt"), "$   [TITEL]" & vbLf & "Vertaald" & vbLf & "$   [OUD]" & vbLf & "weg")
         Instellen("Klas A",
                   Sub(dialoog)
@@ -140,7 +140,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J16_TheBaseTextFileCannotBeChosen()
+    Public Sub TheBaseTextFileCannotBeChosen()
         Instellen("Klas A",
                   Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageTeksten
@@ -150,7 +150,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J17_AdvancedTabEditsTheRawIniOpensFoldersAndExplains()
+    Public Sub AdvancedTabEditsTheRawIniOpensFoldersAndExplains()
         Dim pad As String = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Map, "bin") & Path.PathSeparator & pad)
         Try
@@ -182,7 +182,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J18_SturingTabShowsTheGuidanceFile()
+    Public Sub SturingTabShowsTheGuidanceFile()
         Instellen("Klas A",
                   Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageSturing
@@ -193,7 +193,7 @@ Public Class KlasInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J19_ObjectenTabShowsTicksSavesAndCompiles()
+    Public Sub ObjectenTabShowsTicksSavesAndCompiles()
         Instellen("Klas A",
                   Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageObjecten

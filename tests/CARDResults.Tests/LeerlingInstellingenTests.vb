@@ -1,7 +1,7 @@
 Imports CARDResults
 
 ''' <summary>
-''' Jobs J20 to J22: the student settings, frmLeerlingInstellingenWijzigen, opened with Instellen.
+''' The student settings, frmLeerlingInstellingenWijzigen, opened with Instellen.
 ''' </summary>
 Public Class LeerlingInstellingenTests
     Inherits WinCARDTest
@@ -20,7 +20,7 @@ Public Class LeerlingInstellingenTests
     End Function
 
     <Fact>
-    Public Sub J20_SturingFlagsAreShownAndWrittenIntoTheResultsFile()
+    Public Sub SturingFlagsAreShownAndWrittenIntoTheResultsFile()
         Instellen(Sub(dialoog)
                       Assert.True(dialoog.chkGuidanceIsOn.Checked)
                       Assert.False(dialoog.chkGuidanceCanBeSwitchedOnOrOff.Checked)
@@ -38,7 +38,7 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J21_NameAndPasswordAreChanged()
+    Public Sub NameAndPasswordAreChanged()
         Dim instellingen As New frmLeerlingInstellingenWijzigen
         Instellen(Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
@@ -63,7 +63,7 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J21_APasswordAloneKeepsTheName()
+    Public Sub APasswordAloneKeepsTheName()
         Instellen(Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
                       dialoog.txtWachtwoord1.Text = "geheim"
@@ -76,7 +76,7 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J21_StudentsMadeWithNieuweLeerlingAreChangedBeforeVerversen()
+    Public Sub StudentsMadeWithNieuweLeerlingAreChangedBeforeVerversen()
         Dim venster = Hoofdvenster()
         Dim regels As New frmLeerlingInstellingenWijzigen
         Kies("Klas B")
@@ -111,7 +111,7 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J21_UnequalOrShortPasswordsAreRefused()
+    Public Sub UnequalOrShortPasswordsAreRefused()
         For Each wachtwoorden As String() In {New String() {"wachtwoord1", "wachtwoord2"}, New String() {"kort", "kort"}}
             Dim meldingen = Instellen(Sub(dialoog)
                                           dialoog.TabControl1.SelectedTab = dialoog.TabPageNaamWachtwoord
@@ -127,7 +127,7 @@ Public Class LeerlingInstellingenTests
     End Sub
 
     <Fact>
-    Public Sub J22_VerwijderAlleTestResultatenClearsTheTestSlotsOnly()
+    Public Sub VerwijderAlleTestResultatenClearsTheTestSlotsOnly()
         Dim voor = File.ReadAllBytes(BestandJan)
         Instellen(Sub(dialoog)
                       dialoog.TabControl1.SelectedTab = dialoog.TabPageResultaat
